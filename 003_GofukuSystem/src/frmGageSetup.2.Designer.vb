@@ -1,0 +1,50 @@
+Partial Class frmGageSetup
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cboInput28 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass28 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput27 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass27 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput26 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass26 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput25 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass25 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput24 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass24 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput23 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass23 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput22 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass22 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput21 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass21 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents cboInput55 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass55 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput54 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass54 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput53 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass53 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput52 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass52 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput51 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass51 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput50 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass50 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput49 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass49 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput48 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass48 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput47 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass47 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput46 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass46 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput45 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass45 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput44 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass44 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput43 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass43 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput42 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass42 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboInput41 As System.Windows.Forms.ComboBox
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmUserGage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents cboClass75 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass74 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass73 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass72 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass71 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass70 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass69 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass68 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass67 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass66 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass65 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass64 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass63 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass62 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass61 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass35 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass34 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass33 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass32 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass31 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass30 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass29 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass28 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass27 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass26 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass25 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass24 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass23 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass22 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass21 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents cboClass1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass2 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass3 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass4 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass6 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass7 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass8 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass9 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass10 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass11 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass12 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass13 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboClass14 As System.Windows.Forms.ComboBox
+End Class

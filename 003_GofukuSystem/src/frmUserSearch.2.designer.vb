@@ -1,0 +1,56 @@
+Partial Class frmUserSearch
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblSerchUserCount As System.Windows.Forms.Label
+    Friend WithEvents lblAllUserCount As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents cboJob As System.Windows.Forms.ComboBox
+    Friend WithEvents cboRelation As System.Windows.Forms.ComboBox
+    Friend WithEvents cboMenber As System.Windows.Forms.ComboBox
+    Friend WithEvents txtCondition24 As InputEx.InputEx
+    Friend WithEvents txtCondition23 As InputEx.InputEx
+    Friend WithEvents txtCondition22 As InputEx.InputEx
+    Friend WithEvents txtCondition21 As InputEx.InputEx
+    Friend WithEvents txtCondition20 As InputEx.InputEx
+    Friend WithEvents txtCondition34 As InputEx.InputEx
+    Friend WithEvents txtCondition33 As InputEx.InputEx
+    Friend WithEvents txtCondition32 As InputEx.InputEx
+    Friend WithEvents txtCondition31 As InputEx.InputEx
+    Friend WithEvents txtCondition30 As InputEx.InputEx
+    Friend WithEvents txtCondition44 As InputEx.InputEx
+    Friend WithEvents txtCondition54 As InputEx.InputEx
+    Friend WithEvents txtCondition53 As InputEx.InputEx
+    Friend WithEvents txtCondition43 As InputEx.InputEx
+    Friend WithEvents txtCondition52 As InputEx.InputEx
+    Friend WithEvents txtCondition51 As InputEx.InputEx
+    Friend WithEvents txtCondition42 As InputEx.InputEx
+    Friend WithEvents txtCondition50 As InputEx.InputEx
+    Friend WithEvents txtCondition14 As InputEx.InputEx
+    Friend WithEvents txtCondition41 As InputEx.InputEx
+    Friend WithEvents txtCondition13 As InputEx.InputEx
+    Friend WithEvents txtCondition12 As InputEx.InputEx
+    Friend WithEvents txtCondition40 As InputEx.InputEx
+    Friend WithEvents txtCondition11 As InputEx.InputEx
+    Friend WithEvents txtCondition10 As InputEx.InputEx
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents cmdDeleteLine As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdLineInsert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents cmdSearch As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cboSearchItem5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents cboSearchItem4 As System.Windows.Forms.ComboBox
+End Class
