@@ -346,11 +346,10 @@ Public Class frmUpdate
                         shtWk(1) = fncNumericConvert(dttData.Rows(intLoop1)("GetCount"))
                         ' GetItem holds one digit per item at position ItemIndex. The count is
                         ' added and the digit is kept within 0 to 9. For example, digit 3 plus
-                        ' GetCount 8 gives 11, which is stored as "9". Only positions above 0
-                        ' returned by Array.IndexOf are used, so codes that are not found (-1) are
-                        ' skipped.
+                        ' GetCount 8 gives 11, which is stored as "9". Codes that Array.IndexOf
+                        ' does not find (-1) are skipped.
                         shtWk(2) = Array.IndexOf(usrItemUserGet.shtItemCode, shtWk(0))
-                        If shtWk(2) > 0 Then
+                        If shtWk(2) >= 0 Then
                             shtWk(3) = usrItemUserGet.shtItemIndex(shtWk(2))
                             shtWk(4) = Mid(strGetItem, shtWk(3), 1)
                             shtWk(4) += shtWk(1)

@@ -67,7 +67,7 @@ Module Module1
         Dim dteTarget As Date
 
         If shtDemandDay = 31 Then
-            dteTarget = DateAdd("d", -Day(dteInputDate) + 1, dteInputDate)  '月初へ
+            dteTarget = DateAdd("d", -DateAndTime.Day(dteInputDate) + 1, dteInputDate)  '月初へ
             Return DateAdd("d", -1, DateAdd("m", 1, dteTarget))   '当月の末日
         Else
             dteTarget = DateAdd("d", -shtDemandDay, DateAdd("m", 1, dteInputDate))
@@ -387,7 +387,7 @@ Module Module1
         Return fvi.FileVersion.ToString()
     End Function
     'SQL実行.
-    Public Function fncSQLFileExcute(ByRef pgCn As NpgsqlConnection, ByVal strSQLFileName As String) As Boolean
+    Public Function fncSQLFileExcute(ByRef pgCn As NpgsqlConnection, ByVal strSQLFileName As String, Optional ByVal blnSemicolon As Boolean = False) As Boolean
         Dim strRead As String
         Dim strEx As String = ""
         Dim blnErr As Boolean = False
@@ -399,6 +399,11 @@ Module Module1
 
         Do While sr.Peek() >= 0
             strRead = Trim(sr.ReadLine())
+            ';で終わる行を文の終わりとする指定なら、その行までを空行と同じに実行する
+            If blnSemicolon AndAlso strRead.EndsWith(";") AndAlso InStr(strRead, "/*", CompareMethod.Text) = 0 Then
+                strEx = strEx & strRead & vbCrLf
+                strRead = ""
+            End If
             If strRead.Length <> 0 Then 'SQL発行
                 If InStr(strRead, "/*", CompareMethod.Text) = 0 Then
                     strEx = strEx & strRead & vbCrLf
