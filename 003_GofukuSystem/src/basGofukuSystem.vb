@@ -26,6 +26,7 @@ Module basGofukuSystem
     ''' slots per gauge set.
     ''' </summary>
     Public Const cntFamilyMax As Integer = 15                  '一人が管理できる家族数
+    Public Const cgintMaxRentalRow As Integer = 25             'セット商品の明細最大行数(売上伝票の明細行数)
 
     'USER_MENBER 送信データのHistoryテーブル----------------------------------------------------------------------------------------
     Public Structure usrItemUserGetTag

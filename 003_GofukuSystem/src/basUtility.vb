@@ -126,6 +126,11 @@ Module basUtility
     End Structure
 #Region "Tエントリー関連"
     Public strCodeSearch As String
+    'DataGridViewの文字寄せ(DataGridViewContentAlignmentの値)
+    Public Enum dgvAlignment As Short
+        MiddleLeft = DataGridViewContentAlignment.MiddleLeft
+        MiddleCenter = DataGridViewContentAlignment.MiddleCenter
+    End Enum
 #End Region '"Tエントリー関連"
 
 #Region "F関数・Sub"

@@ -6,6 +6,11 @@ Imports EvrenexSolutions.KsGrid
 Imports DataGridViewEx
 
 Public Class clsDataView
+    '列の文字寄せ(DataGridViewContentAlignmentの値)
+    Public Enum Alignment As Short
+        Left = DataGridViewContentAlignment.MiddleLeft
+        Right = DataGridViewContentAlignment.MiddleRight
+    End Enum
     ''' <summary>
     ''' Column definitions for one grid line. Initialize must run before Add, and each array index
     ''' is one column. Control codes are 0 text, 1 combo, 2 button (KsGrid only) and 3 check box. A

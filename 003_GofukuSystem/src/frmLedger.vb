@@ -28,7 +28,7 @@ Public Class frmLedger
     Private usrUser As New clsSearch.usrUserTag             '得意先
     Private strDatabaseUserCode As String = ""          '検索用得意先コード
     '
-    Public Shared ReadOnly Property SalesLadgerInstance(ByVal strUserCode As String) As frmLedger
+    Public Shared ReadOnly Property SalesLadgerInstance(Optional ByVal strUserCode As String = "") As frmLedger
         Get
             '
             If frmSalesLadger IsNot Nothing Then
@@ -46,7 +46,7 @@ Public Class frmLedger
         '
     End Property
     '
-    Public Shared ReadOnly Property StockLadgerInstance(ByVal intSupplierCode As String) As frmLedger
+    Public Shared ReadOnly Property StockLadgerInstance(Optional ByVal intSupplierCode As String = "") As frmLedger
         Get
             '
             If frmStockLadger IsNot Nothing Then

@@ -1,0 +1,4 @@
+' PLACEHOLDER: replaced by its issue's work.
+Public Class frmCrjitSimulation
+    Inherits System.Windows.Forms.Form
+End Class
