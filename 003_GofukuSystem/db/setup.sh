@@ -13,13 +13,13 @@ DIR=$(cd "$(dirname "$0")" && pwd)
 RESET=0
 [ "${1:-}" = "--reset" ] && RESET=1
 export PGPORT=${PGPORT:-5432}
-export PGCLIENTENCODING=UTF8
+export PGCLIENTENCODING=UTF8 PGOPTIONS="-c client_min_messages=warning"
 PCNAME=$(hostname | tr 'A-Z' 'a-z')
 
 # psql as the postgres superuser (peer authentication on the unix socket)
 pgsql() {
     if [ "$(id -u)" = 0 ]; then
-        runuser -u postgres -- env PGHOST="${PGHOST:-}" PGPORT="$PGPORT" PGCLIENTENCODING=UTF8 \
+        runuser -u postgres -- env PGHOST="${PGHOST:-}" PGPORT="$PGPORT" PGCLIENTENCODING=UTF8 PGOPTIONS="$PGOPTIONS" \
             ${PGPASSWORD:+PGPASSWORD="$PGPASSWORD"} psql -X -q -v ON_ERROR_STOP=1 -U postgres "$@"
     else
         psql -X -q -v ON_ERROR_STOP=1 -U postgres "$@"
