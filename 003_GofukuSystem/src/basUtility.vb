@@ -325,7 +325,7 @@ Module basUtility
         ' 1ヶ月後の指定された日の次の日を求める
 
         If shtDemandDay = 31 Then      ' 月末の場合
-            dteDate = DateAdd("d", -Day(dteInputDate) + 1, dteInputDate)
+            dteDate = DateAdd("d", -DateAndTime.Day(dteInputDate) + 1, dteInputDate)
             dteDemandDate = DateAdd("d", -1, DateAdd("m", 1, dteDate))
         Else
             dteDate = DateAdd("d", -shtDemandDay, DateAdd("m", 1, dteInputDate))
