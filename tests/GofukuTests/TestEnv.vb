@@ -118,6 +118,7 @@ Public Module TestEnv
         Dim psi As New ProcessStartInfo("bash", "003_GofukuSystem/db/setup.sh --reset") With {
             .WorkingDirectory = RepoRoot, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         psi.EnvironmentVariables("PGHOST") = If(DbHost = "localhost", "", DbHost)
+        psi.EnvironmentVariables("PGPASSWORD") = "password"
         Using p As Process = Process.Start(psi)
             Dim output As String = p.StandardOutput.ReadToEnd() & p.StandardError.ReadToEnd()
             p.WaitForExit()
