@@ -86,7 +86,9 @@ Public Module TestEnv
                 End Select
                 frm.DialogResult = If(allowed.Contains(answer), answer, allowed(0))
             ElseIf dialogHandlers.Count Then
-                dialogHandlers.Dequeue()(frm)
+                ' run after the tick returns, so dialogs that the handler opens are answered too
+                Dim handler As Action(Of Form) = dialogHandlers.Dequeue()
+                frm.BeginInvoke(Sub() handler(frm))
             Else
                 Messages.Add("unexpected dialog: " & frm.Name)
                 frm.DialogResult = DialogResult.Cancel
@@ -115,6 +117,7 @@ Public Module TestEnv
 
     ''' <summary>Drops and recreates datadb from schema.sql.</summary>
     Public Sub DbReset()
+        NpgsqlConnection.ClearAllPools()
         Dim psi As New ProcessStartInfo("bash", "003_GofukuSystem/db/setup.sh --reset") With {
             .WorkingDirectory = RepoRoot, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         psi.EnvironmentVariables("PGHOST") = If(DbHost = "localhost", "", DbHost)
@@ -191,3 +194,75 @@ Public Module TestEnv
     End Sub
 
 End Module
+
+''' <summary>
+''' A program started as its own process by the README's start command (run.sh), driven through
+''' the X display with xdotool.
+''' </summary>
+Public Class ProgramProcess
+    Implements IDisposable
+
+    Public ReadOnly Proc As Process
+
+    Public Sub New(ByVal program As String, ParamArray env() As String)
+        Dim psi As New ProcessStartInfo("bash", "run.sh " & program) With {.WorkingDirectory = RepoRoot, .UseShellExecute = False}
+        For i As Integer = 0 To env.Length - 1 Step 2
+            psi.EnvironmentVariables(env(i)) = env(i + 1)
+        Next
+        Proc = Process.Start(psi)
+    End Sub
+
+    Public Shared Function Xdo(ByVal args As String, Optional ByVal program As String = "xdotool") As String
+        Dim psi As New ProcessStartInfo(program, args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using p As Process = Process.Start(psi)
+            Dim text As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return text.Trim()
+        End Using
+    End Function
+
+    ''' <summary>Id of the newest top-level window whose title matches the pattern, waiting up to 30 seconds.</summary>
+    Public Function WaitWindow(ByVal title As String, Optional ByVal other As String = "") As String
+        For i As Integer = 1 To 150
+            For Each line As String In Xdo("-root -children", "xwininfo").Split(ControlChars.Lf).Reverse()
+                Dim m As Match = Regex.Match(line, "^\s*(0x[0-9a-f]+) ""(.*)"":")
+                If m.Success AndAlso m.Groups(1).Value <> other AndAlso Regex.IsMatch(m.Groups(2).Value, title) AndAlso Xdo("-id " & m.Groups(1).Value, "xwininfo").Contains("IsViewable") Then
+                    Thread.Sleep(1000)
+                    Xdo("windowfocus " & m.Groups(1).Value)
+                    Return m.Groups(1).Value
+                End If
+            Next
+            Thread.Sleep(200)
+        Next
+        Xdo("-window root /tmp/ww.png", "import")
+        Throw New TimeoutException("no window: " & title & vbLf & Xdo("-root -children", "xwininfo"))
+    End Function
+
+    ''' <summary>Clicks at a point given in the form's design coordinates (scaled to the real window size).</summary>
+    Public Sub Click(ByVal window As String, ByVal designSize As Size, ByVal x As Integer, ByVal y As Integer)
+        Dim geometry() As String = Xdo("getwindowgeometry --shell " & window).Split(ControlChars.Lf)
+        Dim width As Integer = CInt(geometry.First(Function(l) l.StartsWith("WIDTH=")).Substring(6))
+        Dim height As Integer = CInt(geometry.First(Function(l) l.StartsWith("HEIGHT=")).Substring(7))
+        Xdo("mousemove --window " & window & " " & CInt(x * width / designSize.Width) & " " & CInt(y * height / designSize.Height))
+        Thread.Sleep(300)
+        Xdo("click 1")
+    End Sub
+
+    Public Sub Keys(ByVal keys As String)
+        Thread.Sleep(300)
+        Xdo("key --delay 100 " & keys)
+    End Sub
+
+    Public Sub Type(ByVal text As String)
+        Thread.Sleep(300)
+        Xdo("type --delay 50 """ & text & """")
+    End Sub
+
+    Public Sub WaitExit()
+        Assert.True(Proc.WaitForExit(60000), "program did not end")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Proc.HasExited Then Proc.Kill()
+    End Sub
+End Class
