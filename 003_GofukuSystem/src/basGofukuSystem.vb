@@ -47,6 +47,146 @@ Module basGofukuSystem
 
     End Structure
 
+    '顧客の年間売上金額(T_User.SalesYear1-3/SalesPrice1-3、買上年1が最新の年)------------------------------------------------
+    Public Structure usrYearPriceTag
+        Public strUserCode As String                   '　顧客コード
+        Public shtYear As Short                        '　伝票の売上年
+        Public lngTotal As Long                        '　伝票の税抜金額
+        Public intYear() As Integer                    '　買上年1-3(Readで読込む)
+        Public lngPrice() As Long                      '　買上金額1-3
+
+        '   伝票の顧客・売上日・金額を控える(読込んだ年間金額はそのまま残す)
+        Public Sub Initialize(ByVal strCode As String, ByVal strDate As String, ByVal lngSlipTotal As Long)
+            strUserCode = strCode
+            shtYear = IIf(IsDate(strDate), Year(CDate(strDate)), 0)
+            lngTotal = lngSlipTotal
+        End Sub
+
+        Public Sub Read()
+            Dim tblUser As DataTable = fncParameterTable("SELECT SalesYear1, SalesPrice1, SalesYear2, SalesPrice2, SalesYear3, SalesPrice3 FROM T_User WHERE UserCode=@p0;", fncStringConvert(strUserCode))
+            ReDim intYear(2)
+            ReDim lngPrice(2)
+            If tblUser.Rows.Count Then
+                For shtIndex As Short = 0 To 2
+                    intYear(shtIndex) = tblUser.Rows(0)(shtIndex * 2)
+                    lngPrice(shtIndex) = tblUser.Rows(0)(shtIndex * 2 + 1)
+                Next
+            End If
+        End Sub
+
+        Public Sub Subtraction()
+            Call subPriceAdd(-lngTotal, False)
+        End Sub
+
+        Public Sub Addition()
+            Call subPriceAdd(lngTotal, True)
+        End Sub
+
+        '   売上年の金額に加える。無い年は加算時だけ年の新しい順の位置に入れ、最も古い年を外す
+        Private Sub subPriceAdd(ByVal lngValue As Long, ByVal blnNewYear As Boolean)
+            If intYear Is Nothing OrElse shtYear = 0 Then Exit Sub
+            Dim shtIndex As Short = Array.IndexOf(intYear, CInt(shtYear))
+            If shtIndex < 0 Then
+                If Not blnNewYear Then Exit Sub
+                shtIndex = 0
+                Do While shtIndex < 3 AndAlso intYear(shtIndex) > shtYear
+                    shtIndex += 1
+                Loop
+                If shtIndex > 2 Then Exit Sub
+                For shtMove As Short = 2 To shtIndex + 1 Step -1
+                    intYear(shtMove) = intYear(shtMove - 1)
+                    lngPrice(shtMove) = lngPrice(shtMove - 1)
+                Next
+                intYear(shtIndex) = shtYear
+                lngPrice(shtIndex) = 0
+            End If
+            lngPrice(shtIndex) += lngValue
+        End Sub
+
+        '   戻り値 True=エラー
+        Public Function DataSave() As Boolean
+            If intYear Is Nothing Then Return False
+            Return fncParameterExcute("UPDATE T_User SET SalesYear1=@p0, SalesPrice1=@p1, SalesYear2=@p2, SalesPrice2=@p3, SalesYear3=@p4, SalesPrice3=@p5 WHERE UserCode=@p6;", _
+                                      intYear(0), CInt(lngPrice(0)), intYear(1), CInt(lngPrice(1)), intYear(2), CInt(lngPrice(2)), fncStringConvert(strUserCode))
+        End Function
+    End Structure
+
+    '家族の購入品(T_UserMenber.GetItem、T_Item.ItemIndexの位置に0～9の個数)--------------------------------------------------
+    Public Structure usrGetItemTag
+        Public strUserCode As String                   '　顧客コード
+        Public strUserName As String                   '　家族名(空白なし)
+        Public strGetItem As String                    '　購入品の桁(Readで読込む、家族が無ければ空)
+        Public shtItem(,) As Short                     '　読込んだ伝票の商品コード(,0)と個数(,1)
+
+        Public Sub Initialize(ByVal strCode As String, ByVal strName As String)
+            strUserCode = strCode
+            strUserName = strName
+            strGetItem = ""
+            ReDim shtItem(cgintMaxRentalRow - 1, 1)
+        End Sub
+
+        Public Sub Read()
+            Dim tblMenber As DataTable = fncParameterTable("SELECT GetItem FROM T_UserMenber WHERE UserCode=@p0 AND TRANSLATE(UserName,'　 ','')=@p1;", fncStringConvert(strUserCode), fncStringConvert(strUserName))
+            strGetItem = IIf(tblMenber.Rows.Count, fncStringConvert(tblMenber.Rows(0)(0)), "")
+        End Sub
+
+        '   読込んだ伝票の商品を購入品から引く
+        Public Sub Subtraction()
+            For shtIndex As Short = 0 To shtItem.GetUpperBound(0)
+                Call Addition(shtItem(shtIndex, 0), -shtItem(shtIndex, 1))
+            Next
+        End Sub
+
+        '   商品の個数を購入品の桁に加える(0～9に収める)
+        Public Sub Addition(ByVal shtCode As Short, ByVal shtCount As Short)
+            If shtCode < 1 OrElse usrItemUserGet.shtItemCode Is Nothing Then Exit Sub
+            Dim shtIndex As Short = Array.IndexOf(usrItemUserGet.shtItemCode, shtCode)
+            If shtIndex < 0 Then Exit Sub
+            Dim shtPosition As Short = usrItemUserGet.shtItemIndex(shtIndex)
+            If shtPosition < 1 OrElse shtPosition > strGetItem.Length Then Exit Sub
+            Mid(strGetItem, shtPosition, 1) = Math.Min(Math.Max(Val(Mid(strGetItem, shtPosition, 1)) + shtCount, 0), 9).ToString
+        End Sub
+
+        '   戻り値 True=エラー
+        Public Function DataSave() As Boolean
+            If fncStringConvert(strGetItem).Length = 0 Then Return False
+            Return fncParameterExcute("UPDATE T_UserMenber SET GetItem=@p0 WHERE UserCode=@p1 AND TRANSLATE(UserName,'　 ','')=@p2;", _
+                                      strGetItem, fncStringConvert(strUserCode), fncStringConvert(strUserName))
+        End Function
+    End Structure
+
+    '   パラメータ(@p0,@p1...)付きSQLの実行　戻り値 True=エラー
+    Public Function fncParameterExcute(ByVal strSQL As String, ByVal ParamArray objValue() As Object) As Boolean
+        Try
+            Using npgCommand As New NpgsqlCommand(strSQL, basUtility.Cnn)
+                For shtIndex As Short = 0 To objValue.Length - 1
+                    npgCommand.Parameters.AddWithValue("p" & shtIndex, objValue(shtIndex))
+                Next
+                npgCommand.ExecuteNonQuery()
+            End Using
+        Catch ex As NpgsqlException
+            MessageBox.Show(strSQL, "Execute:" & ex.BaseMessage, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            Return True
+        End Try
+        Return False
+    End Function
+
+    '   パラメータ(@p0,@p1...)付きSELECTの結果(エラー時は空の表)
+    Public Function fncParameterTable(ByVal strSQL As String, ByVal ParamArray objValue() As Object) As DataTable
+        Dim tblResult As New DataTable
+        Try
+            Using npgAdapter As New NpgsqlDataAdapter(strSQL, basUtility.Cnn)
+                For shtIndex As Short = 0 To objValue.Length - 1
+                    npgAdapter.SelectCommand.Parameters.AddWithValue("p" & shtIndex, objValue(shtIndex))
+                Next
+                npgAdapter.Fill(tblResult)
+            End Using
+        Catch ex As NpgsqlException
+            MessageBox.Show(strSQL, "CursorOpen:" & ex.BaseMessage, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+        End Try
+        Return tblResult
+    End Function
+
     Public Structure usrUserMenberTag
         Public strUserName As String
         Public strBerthday As String

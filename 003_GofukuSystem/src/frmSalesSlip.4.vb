@@ -236,8 +236,9 @@ Partial Public Class frmSalesSlip
 
         dlgReturn = subDataSaveCheck()
         If dlgReturn <> DialogResult.OK Then
-            ' Retry from the check passes through; any other non-OK result is reported as OK.
-            subDataSave = CType(IIf(dlgReturn = DialogResult.Retry, DialogResult.Retry, DialogResult.OK), DialogResult)
+            ' Retry from the check, and Cancel (back to the form) of frmSave, keep the form; any other
+            ' non-OK result is reported as OK.
+            subDataSave = CType(IIf(dlgReturn = DialogResult.Retry OrElse dlgReturn = DialogResult.Cancel, DialogResult.Retry, DialogResult.OK), DialogResult)
             Exit Function
         End If
 
