@@ -455,6 +455,7 @@ Module basGofukuSystem
                 .strGagePoint = usrBuffer(shtLine).strGagePoint
                 .strGageSize = usrBuffer(shtLine).strGageSize
                 .strGageComment = usrBuffer(shtLine).strGageComment
+                .strGetItem = usrBuffer(shtLine).strGetItem
             End With
         Next
         ' The freed last row is reset so that it does not keep a copy of the row above it.
@@ -477,6 +478,7 @@ Module basGofukuSystem
                 .strGagePoint = usrBuffer(shtLine).strGagePoint
                 .strGageSize = usrBuffer(shtLine).strGageSize
                 .strGageComment = usrBuffer(shtLine).strGageComment
+                .strGetItem = usrBuffer(shtLine).strGetItem
             End With
         Next
         ' The inserted slot is reset to blank values.
