@@ -762,6 +762,8 @@ Module basGofukuSystem
                     ";"
         ' The order is fixed: 0 GagePoint, 1 GageSize, 2 GageComment, 3 HouseMark.
         strBuild = basUtility.pglExcuteScalarLine(basUtility.Cnn, strSQL)
+        '   未登録の顧客・家族は作成できない
+        If strBuild.Length < 4 Then Return True
 
         basUtility.pglBeginTransaction(basUtility.Cnn)
         '   一時テーブルのデータを全部削除    

@@ -691,7 +691,7 @@ Partial Public Class frmUser
         chkCheck3.Checked = True
     End Sub
 
-    Private Sub cmdGage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdGage.Click, cmdGetItem.Click
+    Private Sub cmdFamilyForm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdGage.Click, cmdGetItem.Click
         Dim shtIndex As Short = fncFamilyIndexGet()
         If shtIndex < 0 Then Exit Sub
         Using frmChild As Form = If(sender Is cmdGage, CType(New frmUserGage, Form), New frmUserGetItem)
