@@ -595,6 +595,7 @@ Module basGofukuSystem
                 .strGagePoint = usrBuffer(shtLine).strGagePoint
                 .strGageSize = usrBuffer(shtLine).strGageSize
                 .strGageComment = usrBuffer(shtLine).strGageComment
+                .strGetItem = usrBuffer(shtLine).strGetItem
             End With
         Next
         ' The freed last row is reset so that it does not keep a copy of the row above it.
@@ -617,6 +618,7 @@ Module basGofukuSystem
                 .strGagePoint = usrBuffer(shtLine).strGagePoint
                 .strGageSize = usrBuffer(shtLine).strGageSize
                 .strGageComment = usrBuffer(shtLine).strGageComment
+                .strGetItem = usrBuffer(shtLine).strGetItem
             End With
         Next
         ' The inserted slot is reset to blank values.
@@ -900,6 +902,8 @@ Module basGofukuSystem
                     ";"
         ' The order is fixed: 0 GagePoint, 1 GageSize, 2 GageComment, 3 HouseMark.
         strBuild = basUtility.pglExcuteScalarLine(basUtility.Cnn, strSQL)
+        '   未登録の顧客・家族は作成できない
+        If strBuild.Length < 4 Then Return True
 
         basUtility.pglBeginTransaction(basUtility.Cnn)
         '   一時テーブルのデータを全部削除    
