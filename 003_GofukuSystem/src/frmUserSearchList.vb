@@ -214,10 +214,10 @@ Public Class frmUserSearchList
                 frmSplitSetup.Tag = strMessageCaption
                 frmSplitSetup.ShowDialog(Me)
             End Using
+            subGridInitialize(True)
             If subCheckColumnNoGet() = False Then Exit Do
             MessageBox.Show("「選択」項目は必須です。", strMessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Loop
-        subGridInitialize(True)
 
         clsCtl.basControlEnabel(Me, True)
 
@@ -287,6 +287,9 @@ Public Class frmUserSearchList
 
                     frmList.ShowDialog(Me)
                     If Me.Tag.ToString.Length <> 0 Then
+                        ' The double-click left the cell in edit mode; ending it first keeps the
+                        ' editor's old text from overwriting the picked name.
+                        grdList.EndEdit()
                         grdList.CurrentCell.Value = Me.Tag
                         grdList.EndEdit()
                     End If
