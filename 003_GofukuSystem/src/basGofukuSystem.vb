@@ -386,6 +386,12 @@ Module basGofukuSystem
                          "(SELECT MAX(SupplierCode) FROM T_Supplier) " & _
                          "ORDER BY Code;"
 
+            Case "経費先"
+                ' 経費先は SupplierClass = 1 の支払先
+                strSQL = "SELECT SupplierCode AS Code, SupplierName AS Name FROM T_Supplier WHERE SupplierCode IN " & _
+                         "((SELECT MIN(SupplierCode) FROM T_Supplier WHERE SupplierClass = 1), " & _
+                         "(SELECT MAX(SupplierCode) FROM T_Supplier WHERE SupplierClass = 1)) ORDER BY Code;"
+
             Case "従業員"
                 strSQL = "Select MenberCode AS Code, MenberName AS Name From T_Menber WHERE MenberCode = " & _
                          "(SELECT MIN(MenberCode) FROM T_Menber) " & _

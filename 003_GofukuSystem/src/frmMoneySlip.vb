@@ -37,9 +37,11 @@ Public Class frmMoneySlip
     End Sub
 
     Private Function fncSlipTotal() As Long
+        Dim lngTotal As Long = 0
         For shtRow As Short = 1 To cntDetailsMax
-            fncSlipTotal += CLng(fncNumericConvert(ksgList.Cell(shtRow, 2).Value))
+            lngTotal += CLng(fncNumericConvert(ksgList.Cell(shtRow, 2).Value))
         Next
+        Return lngTotal
     End Function
 
     Private Sub subSlipTotalRefresh()
@@ -288,9 +290,10 @@ Public Class frmMoneySlip
 
     Private Sub txtUserCode_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtUserCode.Validating
         If txtUserCode.inpExTextChange = False Then Exit Sub
+        '空・未登録の番号はお客様名を空にする(保存時に「顧客名が不正です」)
         If fncUserNameComboSet(txtUserCode.inpExValue, cboUserName) Then
-            MessageBox.Show("固定客の検索に失敗しました。", strMessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            e.Cancel = True
+            MessageBox.Show(IIf(txtUserCode.inpExValue.Length, "電話番号「" & txtUserCode.inpExValue & "」の顧客は登録されていません", "電話番号が入力されていません"), _
+                            strMessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             cboUserName.SelectedIndex = 0
         End If

@@ -39,9 +39,11 @@ Public Class frmPaySlip
     End Sub
 
     Private Function fncSlipTotal() As Long
+        Dim lngTotal As Long = 0
         For shtRow As Short = 1 To cntDetailsMax
-            fncSlipTotal += CLng(fncNumericConvert(ksgList.Cell(shtRow, 2).Value))
+            lngTotal += CLng(fncNumericConvert(ksgList.Cell(shtRow, 2).Value))
         Next
+        Return lngTotal
     End Function
 
     Private Sub subSlipTotalRefresh()
@@ -298,7 +300,6 @@ Public Class frmPaySlip
     Private Sub txtSupplierCode_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSupplierCode.Validating
         If txtSupplierCode.inpExTextChange AndAlso subSupplierSearch() Then
             MessageBox.Show("支払先の検索に失敗しました", strMessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            e.Cancel = True
         End If
     End Sub
 

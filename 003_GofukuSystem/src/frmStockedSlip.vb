@@ -272,7 +272,6 @@ Public Class frmStockedSlip
     Private Sub txtSupplierCode_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSupplierCode.Validating
         If txtSupplierCode.inpExTextChange AndAlso subSupplierSearch() Then
             MessageBox.Show("仕入先の検索に失敗しました", strMessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            e.Cancel = True
         End If
     End Sub
 

@@ -69,7 +69,9 @@ Public Class SlipLedgerTests
                      f.txtSupplierCode.inpExTextChange = True
                      f.ValidateChildren()
                      f.txtSupplierCode.inpExValue = "1"
+                     f.txtSupplierCode.inpExTextChange = True
                      f.ValidateChildren()
+                     Assert.Equal("京都織物", f.lblSupplierName.Text)
                      f.ksgList.Cell(1, 1).Value = "振込"
                      TypeCell(f.ksgList, 1, 2, "40000")
                      f.ksgList.Cell(2, 1).Value = "振込手数料"
