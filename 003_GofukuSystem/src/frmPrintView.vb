@@ -280,7 +280,7 @@ Public Class frmPrintView
 
         End Select
 
-        If e.Cancel = True Then
+        If e.Cancel = False Then
             Me.Dispose()
         End If
 
@@ -501,7 +501,7 @@ Public Class frmPrintView
         Me.blnDataChanged = True
     End Sub
 
-    Private Sub cbo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPrintPaper.SelectedIndexChanged, cboOrientation.SelectedIndexChanged, cboThickness.SelectedIndexChanged
+    Private Sub cbo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPrintPaper.SelectedIndexChanged, cboOrientation.SelectedIndexChanged, cboThickness.SelectedIndexChanged, nudTopMargin.ValueChanged, nudLeftMargin.ValueChanged, nudRightMargin.ValueChanged, nudBottomMargin.ValueChanged
         blnDataChanged = True
     End Sub
 
