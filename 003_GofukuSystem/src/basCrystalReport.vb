@@ -15,7 +15,6 @@ Module basCrystalReport
 
     Private Const strCompanyColumns As String = "c.Name AS CompanyName, c.ZipCode AS CompanyZip, c.Address1 AS CompanyAddress1, " & _
         "c.Address2 AS CompanyAddress2, c.TelNo AS CompanyTel, c.FaxNo AS CompanyFax"
-    Private Const strItemCode As String = "CASE WHEN d.ItemCode ~ '^-?[0-9]{1,9}$' THEN d.ItemCode::integer END AS ItemCode"
 
     ' ********************************************************************************************************
     '   機能      : 帳票の取得
@@ -54,7 +53,7 @@ Module basCrystalReport
                 strSQL = "SELECT @p2 AS PrintCaption, @p0 AS StartDate, @p1 AS EndDate, s.SlipCode, s.SalesDate, s.LimitDate, s.RentalStartDate, " & _
                          "s.RentalEndDate, s.UserCode, s.UserName, s.IntroductionMenberName, s.ChageMenberName, s.SalesmanName, s.DetailPrice, " & _
                          "s.InProcessCost, s.TaxOutPrice + s.TaxPrice - s.DetailPrice AS OutTaxPrice, s.TaxInPrice, s.Memo1, s.Memo2, d.SerialNo, " & _
-                         strItemCode & ", d.ItemNumber, d.ItemName, d.ItemUnit, d.ItemCount, d.ItemCost, d.ItemPrice " & _
+                         "CASE WHEN d.ItemCode ~ '^-?[0-9]{1,9}$' THEN d.ItemCode::integer END AS ItemCode, d.ItemNumber, d.ItemName, d.ItemUnit, d.ItemCount, d.ItemCost, d.ItemPrice " & _
                          "FROM Q_SalesSlipList s JOIN T_SalesSlipDetail d ON d.SlipCode = s.SlipCode " & _
                          IIf(strReportName = "売上伝票", "WHERE s.SlipCode BETWEEN @p0 AND @p1 ORDER BY s.SlipCode, d.SerialNo", _
                                                         "WHERE s.SalesDate BETWEEN @p0 AND @p1 ORDER BY s.SalesDate, s.SlipCode, d.SerialNo")
@@ -152,12 +151,12 @@ Module basCrystalReport
 
             Case "入出金日計表"
                 strTable = "tblDayFinishMoneyPay"
-                strSQL = "SELECT @p2 AS SalesStockFluge, " & String.Format("COALESCE(Sum({5}), 0) AS GrandTotal", strFinish)
+                strSQL = String.Format("SELECT @p0 AS StartDate, @p1 AS EndDate, @p2 AS SalesStockFluge, {7} AS SlipDate, Sum({5}) AS GrandTotal", strFinish)
                 For intIndex As Integer = 1 To 10
-                    strSQL &= String.Format(", COALESCE(Sum({0}{1}), 0) AS Total{1}, (SELECT ClassName FROM T_ClassItem WHERE ClassCode = {2}) AS ClassName{1}", _
+                    strSQL &= String.Format(", Sum({0}{1}) AS Total{1}, (SELECT ClassName FROM T_ClassItem WHERE ClassCode = {2}) AS ClassName{1}", _
                                             strFinish(8), intIndex, CInt(strFinish(9)) + intIndex - 1)
                 Next
-                strSQL &= String.Format(" FROM {6} WHERE {7} BETWEEN @p0 AND @p1", strFinish)
+                strSQL &= String.Format(" FROM {6} WHERE {7} BETWEEN @p0 AND @p1 GROUP BY {7} ORDER BY {7}", strFinish)
 
             Case "在庫表"
                 ' 得意先(仕入先)ごとの 繰越・期間の売上(仕入)・税・入金(支払)と種類別の入金(支払)

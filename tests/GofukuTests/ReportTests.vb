@@ -1,5 +1,12 @@
 Public Class ReportTests
+    Implements IDisposable
     Private Shared blnSeeded As Boolean
+
+    ' leaves no open or pooled session behind for the next class's database reset
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If GofukuSystem.basUtility.Cnn IsNot Nothing Then GofukuSystem.basUtility.Cnn.Close()
+        NpgsqlConnection.ClearAllPools()
+    End Sub
 
     ' customers U001 (staff 1) / U002, supplier 10 / expense payee 20, one slip of each kind in May 2024
     Private Shared Sub Seed()
@@ -49,7 +56,8 @@ Public Class ReportTests
     <InlineData("仕立伝票", "U001", "U001", "山田花子", True, False, "UserName,GageName,HouseMark,CompanyName,HouseMarkPrint,CommentPrint|山田花子,身丈,丸に橘,テスト呉服店,1,0")>
     <InlineData("顧客検索DM", Nothing, Nothing, 1, "", "", "GuidanceNamePrint,UserName,Address1,Address2|1,山田花子,東京都,1-2")>
     <InlineData("棚卸表", "5-001", "5-999", "True", "", "", "GoodsCode,SupplierName,StockCount|5-001,京都織物,2")>
-    <InlineData("入出金日計表", "2024/05/01", "2024/05/31", 1, "", "", "SalesStockFluge,GrandTotal,Total2,ClassName2,Total1,ClassName1|1,4400,4400,振込,0,現金")>
+    <InlineData("日計表", "2024/05/01", "2024/05/31", 0, "", "", "SalesStockFluge,SlipDate,TaxOutTotal,TaxPriceTotal,TaxInTotal|0,2024/05/10,10000,1000,11000|0,2024/05/20,5000,500,5500")>
+    <InlineData("入出金日計表", "2024/05/01", "2024/05/31", 1, "", "", "SalesStockFluge,SlipDate,GrandTotal,Total2,ClassName2,Total1,ClassName1|1,2024/05/25,4400,4400,振込,0,現金")>
     <InlineData("在庫表", "2024/05/12", "2024/05/31", 0, "", "", "UserCode,UserName,ChageMenberName,CarryOver,StockPrice,StockTax,PayTotal,Pay1,Pay2|U001,山田花子,担当一郎,12000,0,0,3000,2000,1000|U002,鈴木,,0,5000,500,0,0,0")>
     <InlineData("在庫表", "2024/05/01", "2024/05/31", 1, "", "", "ProcessName,UserCode,UserName,CarryOver,StockPrice,PayTotal,Pay2|仕入,10,京都織物,500,4000,4400,4400")>
     <InlineData("売上伝票一覧", "2024/05/15", "2024/05/31", "", "", "", "SlipCode,UserName,TaxInPrice,ItemName|S2,鈴木,5500,着物")>
