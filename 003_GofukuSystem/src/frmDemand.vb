@@ -53,7 +53,7 @@ Public Class frmDemand
         End Using
         ' 一覧の選択は「コード/家族番号」でこのフォームの Tag に返る
         If fncStringConvert(Me.Tag).Length = 0 Then Exit Sub
-        With CType(sender, InputEx.InputEx)
+        With CType(CType(sender, Control).Parent, InputEx.InputEx)
             .inpExValue = Split(Me.Tag, "/")(0)
             .inpExTextChange = True
         End With

@@ -332,7 +332,7 @@ Partial Public Class frmSalesSlip
 
     Private Sub txtMenberCode_inpExClick(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles txtIntroductionMenberCode.inpExClick, txtChageMenberCode.inpExClick, txtSalesManCode.inpExClick
-        Dim txtCode As InputEx.InputEx = sender
+        Dim txtCode As InputEx.InputEx = CType(sender, Control).Parent
 
         Using frmChildTmp As New frmList()
             frmChildTmp.Tag = "従業員"

@@ -462,7 +462,7 @@ Partial Public Class frmUser
 
     '   担当者・紹介者・住居の一覧選択
     Private Sub txtCode_inpExClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtChageMenberCode.inpExClick, txtIntroductionMenberCode.inpExClick, txtHouseRenge.inpExClick
-        Dim txtCode As InputEx.InputEx = sender
+        Dim txtCode As InputEx.InputEx = CType(sender, Control).Parent
         Using frmChild As New frmList()
             frmChild.Tag = IIf(txtCode Is txtHouseRenge, "住居名", "従業員")
             frmChild.ShowDialog(Me)

@@ -282,6 +282,16 @@ Namespace InputEx
             End Select
         End Function
 
+        ' Enter moves on to the next control (the forms leave Enter to this box); a multi-line box keeps it.
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.KeyCode = Keys.Enter AndAlso Not Multiline AndAlso Not e.Handled AndAlso FindForm() IsNot Nothing Then
+                FindForm().SelectNextControl(Me, True, True, True, True)
+                e.Handled = True
+                e.SuppressKeyPress = True
+            End If
+        End Sub
+
         Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
             If Not Char.IsControl(e.KeyChar) AndAlso Not fncCharAllowed(e.KeyChar, SelectionStart) Then e.Handled = True
             MyBase.OnKeyPress(e)
@@ -342,7 +352,8 @@ Namespace InputEx
         End Sub
 
         Private Sub cmdSide_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSide.Click
-            If Focus() Then RaiseEvent inpExClick(Me, e)
+            ' The sender is the side button; callers tell the buttons apart by its name (inpExButtonName).
+            If Focus() Then RaiseEvent inpExClick(cmdSide, e)
         End Sub
 
         ' Side button that never takes the focus, so ActiveControl stays on the text box.
