@@ -126,10 +126,10 @@ Module basUtility
     End Structure
 #Region "Tエントリー関連"
     Public strCodeSearch As String
-    'DataGridViewの文字寄せ(DataGridViewContentAlignmentの値)
+    'frmInportが列設定(usrSplitColumnsTag.Add)のIMEモードとコントロール種別に渡す値(0=テキスト、1=コンボボックス)
     Public Enum dgvAlignment As Short
-        MiddleLeft = DataGridViewContentAlignment.MiddleLeft
-        MiddleCenter = DataGridViewContentAlignment.MiddleCenter
+        MiddleLeft = 0
+        MiddleCenter = 1
     End Enum
 #End Region '"Tエントリー関連"
 

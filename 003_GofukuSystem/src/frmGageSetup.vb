@@ -5,7 +5,7 @@ Partial Public Class frmGageSetup
     Inherits System.Windows.Forms.Form
 
 	Private blnDataChanged As Boolean
-	Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+	Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
 		' ProductName is the product name of the assembly that defines the active control, so this
 		' tells the custom grid and input controls apart from standard ones.
@@ -51,23 +51,29 @@ Partial Public Class frmGageSetup
 
 	End Sub
 
-    Private Sub cboInput1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboInput1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles cboInput15.SelectedIndexChanged, cboInput14.SelectedIndexChanged, cboInput13.SelectedIndexChanged, cboInput12.SelectedIndexChanged, cboInput11.SelectedIndexChanged, _
+                cboInput10.SelectedIndexChanged, cboInput9.SelectedIndexChanged, cboInput8.SelectedIndexChanged, cboInput7.SelectedIndexChanged, cboInput6.SelectedIndexChanged, _
+                cboInput5.SelectedIndexChanged, cboInput4.SelectedIndexChanged, cboInput3.SelectedIndexChanged, cboInput2.SelectedIndexChanged, cboInput1.SelectedIndexChanged
         blnDataChanged = True
     End Sub
 
-    Private Sub cboClass1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboClass1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+        Handles cboClass15.SelectedIndexChanged, cboClass14.SelectedIndexChanged, cboClass13.SelectedIndexChanged, cboClass12.SelectedIndexChanged, cboClass11.SelectedIndexChanged, _
+                cboClass10.SelectedIndexChanged, cboClass9.SelectedIndexChanged, cboClass8.SelectedIndexChanged, cboClass7.SelectedIndexChanged, cboClass6.SelectedIndexChanged, _
+                cboClass5.SelectedIndexChanged, cboClass4.SelectedIndexChanged, cboClass3.SelectedIndexChanged, cboClass2.SelectedIndexChanged, cboClass1.SelectedIndexChanged
         blnDataChanged = True
     End Sub
 
     Private Sub cboInput2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles cboInput28.SelectedIndexChanged, cboInput27.SelectedIndexChanged, cboInput26.SelectedIndexChanged, cboInput25.SelectedIndexChanged, cboInput24.SelectedIndexChanged, cboInput23.SelectedIndexChanged, cboInput22.SelectedIndexChanged, cboInput21.SelectedIndexChanged
+        Handles cboInput35.SelectedIndexChanged, cboInput34.SelectedIndexChanged, cboInput33.SelectedIndexChanged, cboInput32.SelectedIndexChanged, cboInput31.SelectedIndexChanged, cboInput30.SelectedIndexChanged, cboInput29.SelectedIndexChanged, cboInput28.SelectedIndexChanged, cboInput27.SelectedIndexChanged, cboInput26.SelectedIndexChanged, cboInput25.SelectedIndexChanged, cboInput24.SelectedIndexChanged, cboInput23.SelectedIndexChanged, cboInput22.SelectedIndexChanged, cboInput21.SelectedIndexChanged
         ' Any change of selection sets the flag, including one made from code, not only one made
         ' by the user.
         blnDataChanged = True
     End Sub
 
     Private Sub cboClass2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles cboClass28.SelectedIndexChanged, cboClass27.SelectedIndexChanged, cboClass26.SelectedIndexChanged, cboClass25.SelectedIndexChanged, cboClass24.SelectedIndexChanged, cboClass23.SelectedIndexChanged, cboClass22.SelectedIndexChanged, cboClass21.SelectedIndexChanged
+        Handles cboClass35.SelectedIndexChanged, cboClass34.SelectedIndexChanged, cboClass33.SelectedIndexChanged, cboClass32.SelectedIndexChanged, cboClass31.SelectedIndexChanged, cboClass30.SelectedIndexChanged, cboClass29.SelectedIndexChanged, cboClass28.SelectedIndexChanged, cboClass27.SelectedIndexChanged, cboClass26.SelectedIndexChanged, cboClass25.SelectedIndexChanged, cboClass24.SelectedIndexChanged, cboClass23.SelectedIndexChanged, cboClass22.SelectedIndexChanged, cboClass21.SelectedIndexChanged
         blnDataChanged = True
     End Sub
 
@@ -100,5 +106,83 @@ Partial Public Class frmGageSetup
         blnDataChanged = True
     End Sub
 
+
+    Private ReadOnly strInputList() As String = {"未使用", "使用"}                             'InputNの1文字(0/1)
+    Private ReadOnly strClassList() As String = {"寸法", "型紙", "広巾・バチ広", "腹幅・幅"}  'ClassNの1文字(frmUserGageのコンボの種類)
+
+    ''' <summary>
+    ''' 4つの見出しと4×15の寸法名・入力区分・分類をusrGage(T_GageEnviron)から画面にセットする。
+    ''' 欄の番号はfrmUserGageと同じく群ごとに20ずつ進む(1-15, 21-35, 41-55, 61-75)。
+    ''' </summary>
+    Private Sub subControlInit(ByVal frm As Form)
+        Dim strGage(,) As String = {{usrGage.strCaption1, usrGage.strName1, usrGage.strInput1, usrGage.strClass1},
+                                    {usrGage.strCaption2, usrGage.strName2, usrGage.strInput2, usrGage.strClass2},
+                                    {usrGage.strCaption3, usrGage.strName3, usrGage.strInput3, usrGage.strClass3},
+                                    {usrGage.strCaption4, usrGage.strName4, usrGage.strInput4, usrGage.strClass4}}
+
+        For intIndex As Short = 0 To 3
+            Dim gbo As GroupBox = CType(frm.Controls("GroupBox" & (intIndex + 1)), GroupBox)
+            CType(gbo.Controls("txtCaption" & (intIndex + 1)), InputEx.InputEx).inpExValue = strGage(intIndex, 0)
+            For intGageIdx As Short = 1 To 15
+                Dim intNo As Integer = intIndex * 20 + intGageIdx
+                CType(gbo.Controls("txtGageName" & intNo), InputEx.InputEx).inpExValue = fncStringSeparateValueGet(intGageIdx, 10, strGage(intIndex, 1))
+                basComboboxItemSet(CType(gbo.Controls("cboInput" & intNo), ComboBox), IIf(fncStringSeparateValueGet(intGageIdx, 1, strGage(intIndex, 2)) = "1", 1, 0), strInputList)
+                basComboboxItemSet(CType(gbo.Controls("cboClass" & intNo), ComboBox), fncNumericConvert(fncStringSeparateValueGet(intGageIdx, 1, strGage(intIndex, 3))), strClassList)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 画面の内容をT_GageEnviron(1行だけ)に書く。名前は10文字ずつ、区分は1文字ずつ15欄をつなぐ。
+    ''' 戻値：True=エラー
+    ''' </summary>
+    Private Function subDataSave() As Boolean
+        Dim objValues(15) As Object
+
+        For intIndex As Short = 0 To 3
+            Dim gbo As GroupBox = CType(Me.Controls("GroupBox" & (intIndex + 1)), GroupBox)
+            Dim strName As String = "", strInput As String = "", strClass As String = ""
+            For intGageIdx As Short = 1 To 15
+                Dim intNo As Integer = intIndex * 20 + intGageIdx
+                strName &= CType(gbo.Controls("txtGageName" & intNo), InputEx.InputEx).inpExValue.PadRight(10).Substring(0, 10)
+                strInput &= Math.Max(CType(gbo.Controls("cboInput" & intNo), ComboBox).SelectedIndex, 0).ToString
+                strClass &= Math.Max(CType(gbo.Controls("cboClass" & intNo), ComboBox).SelectedIndex, 0).ToString
+            Next
+            objValues(intIndex * 4) = CType(gbo.Controls("txtCaption" & (intIndex + 1)), InputEx.InputEx).inpExValue
+            objValues(intIndex * 4 + 1) = strName
+            objValues(intIndex * 4 + 2) = strInput
+            objValues(intIndex * 4 + 3) = strClass
+        Next
+
+        Call pglBeginTransaction(Cnn)
+        If pglParameterExcute("UPDATE T_GageEnviron SET Caption1=@p0, Name1=@p1, Input1=@p2, Class1=@p3, Caption2=@p4, Name2=@p5, Input2=@p6, Class2=@p7, " _
+                & "Caption3=@p8, Name3=@p9, Input3=@p10, Class3=@p11, Caption4=@p12, Name4=@p13, Input4=@p14, Class4=@p15;", objValues) Then
+            Call pglRollbackTransaction(Cnn)
+            Return True
+        End If
+        Call pglCommitTransaction(Cnn)
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' 変更があればfrmSaveで確認し、保存したらusrGageを読み直す(frmUserGageが新しい名前を使う)。
+    ''' </summary>
+    Private Sub frmGageSetup_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If blnDataChanged = False Then Exit Sub
+
+        Using frmTmp As Form = New frmSave()
+            frmTmp.Tag = vbTab & "True" & vbTab & "False"
+            Select Case frmTmp.ShowDialog(Me)
+                Case DialogResult.OK
+                    If subDataSave() Then
+                        e.Cancel = True
+                    Else
+                        basGageEnvironRead()
+                    End If
+                Case DialogResult.Cancel
+                    e.Cancel = True
+            End Select
+        End Using
+    End Sub
 
 End Class

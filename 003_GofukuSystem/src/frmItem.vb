@@ -104,7 +104,7 @@ Public Class frmItem
                         With objMasterDataset.Tables(cntLockTable).Rows(0)
                             txtItemCode.inpExValue = .Item(cntLockKeyField).ToString
                             txtItemName.inpExValue = .Item("ItemName").ToString
-                            cboItemUnit.SelectedText = .Item("ItemUnit").ToString
+                            cboItemUnit.Text = .Item("ItemUnit").ToString
                             txtItemStckSerialNo.inpExValue = fncNumericConvert(.Item("ItemStockSerialNo"))
                             lblItemIndex.Text = CType(.Item("ItemIndex"), String)
 
@@ -248,7 +248,7 @@ Public Class frmItem
             & ", ItemClass=" & IIf(optItemClass0.Checked, 0, 1).ToString _
             & ", ItemStockCheck=" & IIf(optStockCheck0.Checked, 0, 1) _
             & ", ItemStockSerialNo=" & fncNumericConvert(txtItemStckSerialNo.inpExValue) _
-            & ", ItemUnit=" & fncDatabaseString(cboItemUnit.SelectedText, False) _
+            & ", ItemUnit=" & fncDatabaseString(cboItemUnit.Text, False) _
             & ", GetItemShow=" & IIf(optGetItemShowCheck0.Checked, 0, 1) _
             & ", EditDate = " & fncDatabaseDate(0, Now.Date) _
             & ", EditUser = " & fncDatabaseString(strComputerName, False) _

@@ -1,4 +1,11 @@
-' PLACEHOLDER: replaced by its issue's work.
+''' <summary>
+''' 在庫明細。frmListの"在庫明細"一覧(Q_StockedList)をそのまま使う。
+''' </summary>
 Public Class frmStockedList
-    Inherits System.Windows.Forms.Form
+    Inherits frmList
+
+    Public Sub New()
+        Tag = "在庫明細"
+    End Sub
+
 End Class
