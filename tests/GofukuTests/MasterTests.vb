@@ -7,7 +7,6 @@ Public Class MasterTests
     ' Fresh database and settings, the menu shown while body runs (on the UI thread).
     Private Shared Sub WithMenu(ByVal body As Action(Of GofukuSystem.frmSelect))
         DbReset()
-        NpgsqlConnection.ClearAllPools()   ' pooled connections died with the dropped database
         Sql("INSERT INTO T_Company(Name, StartDate, EndDate) VALUES ('テスト呉服店', '2026-01-01', '2026-12-31')")
         WriteEnviron()
         ResetDialogs()

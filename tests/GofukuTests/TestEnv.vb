@@ -124,6 +124,7 @@ Public Module TestEnv
             p.WaitForExit()
             Assert.True(p.ExitCode = 0, output)
         End Using
+        NpgsqlConnection.ClearAllPools()   ' pooled connections died with the dropped database
     End Sub
 
     Private Function Connect() As NpgsqlConnection
