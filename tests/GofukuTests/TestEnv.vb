@@ -117,7 +117,6 @@ Public Module TestEnv
 
     ''' <summary>Drops and recreates datadb from schema.sql.</summary>
     Public Sub DbReset()
-        NpgsqlConnection.ClearAllPools()
         Dim psi As New ProcessStartInfo("bash", "003_GofukuSystem/db/setup.sh --reset") With {
             .WorkingDirectory = RepoRoot, .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         psi.EnvironmentVariables("PGHOST") = If(DbHost = "localhost", "", DbHost)
