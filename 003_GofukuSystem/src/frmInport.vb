@@ -648,7 +648,7 @@ Public Class frmInport
 
         strSQL = "INSERT INTO T_NewUser (NewUserCode, TelNo, UserControlCode, ChageMenberCode, IntroductionMenberCode, HouseRenge, ZipCode, Address1, Address2, AriaCode, HouseMark, Check1, Check2, Check3, GuidanceSendName, Comment, EntryDate, EditDate) VALUES (" _
                     & usrConvertStatus.intPrimaryKey & ", " _
-                    & "Null, " _
+                    & fncDatabaseString(usrConvert.strTel, False) & ", " _
                     & fncDatabaseString(txtControlCode.inpExValue & usrConvertStatus.intControlCode.ToString, False) & ", " _
                     & "0, " _
                     & "0, " _
@@ -798,6 +798,7 @@ Public Class frmInport
 
                         Case ("新規名簿インポート")
                             blnRet = subReadNewUserConvert(strText)
+                            intCounter += 1
                     End Select
                     strReadText = objStreamReader.ReadLine
 
