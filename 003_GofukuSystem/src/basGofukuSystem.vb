@@ -63,7 +63,7 @@ Module basGofukuSystem
         End Sub
 
         Public Sub Read()
-            Dim tblUser As DataTable = fncParameterTable("SELECT SalesYear1, SalesPrice1, SalesYear2, SalesPrice2, SalesYear3, SalesPrice3 FROM T_User WHERE UserCode=@p0;", fncStringConvert(strUserCode))
+            Dim tblUser As DataTable = fncParameterTableGet("SELECT SalesYear1, SalesPrice1, SalesYear2, SalesPrice2, SalesYear3, SalesPrice3 FROM T_User WHERE UserCode=@p0;", fncStringConvert(strUserCode))
             ReDim intYear(2)
             ReDim lngPrice(2)
             If tblUser.Rows.Count Then
@@ -106,7 +106,7 @@ Module basGofukuSystem
         '   戻り値 True=エラー
         Public Function DataSave() As Boolean
             If intYear Is Nothing Then Return False
-            Return fncParameterExcute("UPDATE T_User SET SalesYear1=@p0, SalesPrice1=@p1, SalesYear2=@p2, SalesPrice2=@p3, SalesYear3=@p4, SalesPrice3=@p5 WHERE UserCode=@p6;", _
+            Return pglParameterExcute("UPDATE T_User SET SalesYear1=@p0, SalesPrice1=@p1, SalesYear2=@p2, SalesPrice2=@p3, SalesYear3=@p4, SalesPrice3=@p5 WHERE UserCode=@p6;", _
                                       intYear(0), CInt(lngPrice(0)), intYear(1), CInt(lngPrice(1)), intYear(2), CInt(lngPrice(2)), fncStringConvert(strUserCode))
         End Function
     End Structure
@@ -126,7 +126,7 @@ Module basGofukuSystem
         End Sub
 
         Public Sub Read()
-            Dim tblMenber As DataTable = fncParameterTable("SELECT GetItem FROM T_UserMenber WHERE UserCode=@p0 AND TRANSLATE(UserName,'　 ','')=@p1;", fncStringConvert(strUserCode), fncStringConvert(strUserName))
+            Dim tblMenber As DataTable = fncParameterTableGet("SELECT GetItem FROM T_UserMenber WHERE UserCode=@p0 AND TRANSLATE(UserName,'　 ','')=@p1;", fncStringConvert(strUserCode), fncStringConvert(strUserName))
             strGetItem = IIf(tblMenber.Rows.Count, fncStringConvert(tblMenber.Rows(0)(0)), "")
         End Sub
 
@@ -150,42 +150,10 @@ Module basGofukuSystem
         '   戻り値 True=エラー
         Public Function DataSave() As Boolean
             If fncStringConvert(strGetItem).Length = 0 Then Return False
-            Return fncParameterExcute("UPDATE T_UserMenber SET GetItem=@p0 WHERE UserCode=@p1 AND TRANSLATE(UserName,'　 ','')=@p2;", _
+            Return pglParameterExcute("UPDATE T_UserMenber SET GetItem=@p0 WHERE UserCode=@p1 AND TRANSLATE(UserName,'　 ','')=@p2;", _
                                       strGetItem, fncStringConvert(strUserCode), fncStringConvert(strUserName))
         End Function
     End Structure
-
-    '   パラメータ(@p0,@p1...)付きSQLの実行　戻り値 True=エラー
-    Public Function fncParameterExcute(ByVal strSQL As String, ByVal ParamArray objValue() As Object) As Boolean
-        Try
-            Using npgCommand As New NpgsqlCommand(strSQL, basUtility.Cnn)
-                For shtIndex As Short = 0 To objValue.Length - 1
-                    npgCommand.Parameters.AddWithValue("p" & shtIndex, objValue(shtIndex))
-                Next
-                npgCommand.ExecuteNonQuery()
-            End Using
-        Catch ex As NpgsqlException
-            MessageBox.Show(strSQL, "Execute:" & ex.BaseMessage, MessageBoxButtons.OK, MessageBoxIcon.Hand)
-            Return True
-        End Try
-        Return False
-    End Function
-
-    '   パラメータ(@p0,@p1...)付きSELECTの結果(エラー時は空の表)
-    Public Function fncParameterTable(ByVal strSQL As String, ByVal ParamArray objValue() As Object) As DataTable
-        Dim tblResult As New DataTable
-        Try
-            Using npgAdapter As New NpgsqlDataAdapter(strSQL, basUtility.Cnn)
-                For shtIndex As Short = 0 To objValue.Length - 1
-                    npgAdapter.SelectCommand.Parameters.AddWithValue("p" & shtIndex, objValue(shtIndex))
-                Next
-                npgAdapter.Fill(tblResult)
-            End Using
-        Catch ex As NpgsqlException
-            MessageBox.Show(strSQL, "CursorOpen:" & ex.BaseMessage, MessageBoxButtons.OK, MessageBoxIcon.Hand)
-        End Try
-        Return tblResult
-    End Function
 
     Public Structure usrUserMenberTag
         Public strUserName As String

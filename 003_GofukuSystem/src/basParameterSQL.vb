@@ -1,5 +1,5 @@
 ''' <summary>
-''' 値をパラメータ(@p0, @p1 ...の順)で渡すSQLの実行。エラー表示と戻値はpglExcuteに合わせる。
+''' 値をパラメータ(@p0, @p1 ...の順)で渡すSQLの実行。エラー表示と戻値はpglExcuteに合わせる。空文字はNull。
 ''' 接続はCnn。トランザクション中ならその中で実行される。
 ''' </summary>
 Module basParameterSQL
@@ -7,7 +7,10 @@ Module basParameterSQL
     Private Function fncParameterCommand(ByVal strSQL As String, ByVal objValues() As Object) As NpgsqlCommand
         Dim cmd As New NpgsqlCommand(strSQL, Cnn)
         For shtIndex As Short = 0 To CShort(objValues.Length - 1)
-            cmd.Parameters.AddWithValue("p" & shtIndex, If(objValues(shtIndex), DBNull.Value))
+            ' 空文字はNullで書く(fncDatabaseStringと同じ)
+            Dim objValue As Object = objValues(shtIndex)
+            If objValue Is Nothing OrElse "".Equals(objValue) Then objValue = DBNull.Value
+            cmd.Parameters.AddWithValue("p" & shtIndex, objValue)
         Next
         Return cmd
     End Function

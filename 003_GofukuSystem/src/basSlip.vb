@@ -3,11 +3,6 @@
 ''' </summary>
 Module basSlip
 
-    '戻値：True=エラー(空文字はNullで書く)
-    Public Function fncSlipExcute(ByVal strSQL As String, ByVal ParamArray objValues() As Object) As Boolean
-        Return pglParameterExcute(strSQL, objValues.Select(Function(objValue) IIf("".Equals(objValue), Nothing, objValue)).ToArray)
-    End Function
-
     '入出金区分名(shtBase=0:入金 10:支払)。添字+shtBaseが区分コード
     Public Function fncClassNameGet(ByVal shtBase As Short) As String()
         Dim strName(9) As String

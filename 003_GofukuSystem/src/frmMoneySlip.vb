@@ -145,7 +145,7 @@ Public Class frmMoneySlip
     End Function
 
     Private Function subSlipDelete() As Boolean
-        Return fncSlipExcute("DELETE FROM T_MoneyDetails WHERE SlipCode=@p0; DELETE FROM T_MoneySlip WHERE SlipCode=@p0;", CInt(objPrimaryKey))
+        Return pglParameterExcute("DELETE FROM T_MoneyDetails WHERE SlipCode=@p0; DELETE FROM T_MoneySlip WHERE SlipCode=@p0;", CInt(objPrimaryKey))
     End Function
 
     '戻値：Retry=画面に留まる OK=保存した Ignore=保存しなかった
@@ -161,7 +161,7 @@ Public Class frmMoneySlip
         If shtEntryMode = 0 Then blnError = fncRecordLockControl(Cnn, "Write", cntLockTable).Length <> 0
         If Not blnError Then blnError = subSlipDelete()
         If Not blnError Then
-            blnError = fncSlipExcute("INSERT INTO T_MoneySlip(SlipCode, InDate, UserCode, UserName, MoneyTotal, Memo1, WeDemandDate, " & _
+            blnError = pglParameterExcute("INSERT INTO T_MoneySlip(SlipCode, InDate, UserCode, UserName, MoneyTotal, Memo1, WeDemandDate, " & _
                 "EntryDate, EditDate, EditUser, LockUser) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p9);", _
                 intCode, CDate(txtInDate.inpExValue), txtUserCode.inpExValue, cboUserName.Text, CInt(fncSlipTotal()), _
                 txtMemo1.inpExValue, fncSlipDemandDate(txtInDate.inpExValue, usrCompany.shtDemandDay), objEntryDate, Now, strComputerName)
@@ -171,7 +171,7 @@ Public Class frmMoneySlip
             With ksgList
                 If fncNumericConvert(.Cell(shtRow, 2).Value) <> 0 Then
                     shtSerialNo += 1
-                    blnError = fncSlipExcute("INSERT INTO T_MoneyDetails(SlipCode, SerialNo, MoneyType, ItemPrice, ItemNote) VALUES (@p0, @p1, @p2, @p3, @p4);", _
+                    blnError = pglParameterExcute("INSERT INTO T_MoneyDetails(SlipCode, SerialNo, MoneyType, ItemPrice, ItemNote) VALUES (@p0, @p1, @p2, @p3, @p4);", _
                         intCode, CInt(shtSerialNo), Array.IndexOf(strClassName, fncStringConvert(.Cell(shtRow, 1).Value)), _
                         CInt(fncNumericConvert(.Cell(shtRow, 2).Value)), fncStringConvert(.Cell(shtRow, 3).Value))
                 End If

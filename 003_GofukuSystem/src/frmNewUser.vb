@@ -133,7 +133,7 @@ Public Class frmNewUser
             usrNewUserMenber(shtIndex).Initialize()
         Next
 
-        Dim tblUser As DataTable = pglParameterTableGet("SELECT * FROM T_NewUser WHERE NewUserCode=@p0;", intCode)
+        Dim tblUser As DataTable = fncParameterTableGet("SELECT * FROM T_NewUser WHERE NewUserCode=@p0;", intCode)
         If tblUser.Rows.Count <> 0 Then
             shtEntryMode = 1
             With tblUser.Rows(0)
@@ -157,7 +157,7 @@ Public Class frmNewUser
 
             ' Members are packed from index 0 in their stored order.
             shtIndex = 0
-            For Each rowMenber As DataRow In pglParameterTableGet("SELECT * FROM T_NewUserMenber WHERE NewUserCode=@p0 ORDER BY UserMenberIndex;", intCode).Rows
+            For Each rowMenber As DataRow In fncParameterTableGet("SELECT * FROM T_NewUserMenber WHERE NewUserCode=@p0 ORDER BY UserMenberIndex;", intCode).Rows
                 If shtIndex >= cntFamilyMax Then Exit For
                 With usrNewUserMenber(shtIndex)
                     .strUserName = rowMenber("UserName").ToString
@@ -472,7 +472,7 @@ Public Class frmNewUser
         End With
 
         If Me.Tag.ToString.Length Then
-            Dim tblUser As DataTable = pglParameterTableGet("SELECT NewUserCode FROM T_NewUser WHERE TelNo=@p0 ORDER BY NewUserCode LIMIT 1;", Me.Tag.ToString)
+            Dim tblUser As DataTable = fncParameterTableGet("SELECT NewUserCode FROM T_NewUser WHERE TelNo=@p0 ORDER BY NewUserCode LIMIT 1;", Me.Tag.ToString)
             If tblUser.Rows.Count Then
                 subSQL(tblUser.Rows(0)("NewUserCode"))
             Else

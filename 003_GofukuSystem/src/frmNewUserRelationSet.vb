@@ -31,7 +31,7 @@ Public Class frmNewUserRelationSet
 
         strRelationName = fncMasterListGet("Q_BloodList", shtRelationCode)
 
-        Dim tblRelation As DataTable = pglParameterTableGet("SELECT RelationCode, COUNT(*) AS MenberCount FROM T_NewUserMenber " _
+        Dim tblRelation As DataTable = fncParameterTableGet("SELECT RelationCode, COUNT(*) AS MenberCount FROM T_NewUserMenber " _
             & "WHERE NewUserCode>=@p0 AND NewUserCode<@p1 GROUP BY RelationCode ORDER BY RelationCode;", intStartCode, intEndCode)
 
         usrGrid.Initialize(3)

@@ -153,7 +153,7 @@ Public Class frmPaySlip
     End Function
 
     Private Function subSlipDelete() As Boolean
-        Return fncSlipExcute("DELETE FROM T_PayDetails WHERE SlipCode=@p0; DELETE FROM T_PaySlip WHERE SlipCode=@p0;", CInt(objPrimaryKey))
+        Return pglParameterExcute("DELETE FROM T_PayDetails WHERE SlipCode=@p0; DELETE FROM T_PaySlip WHERE SlipCode=@p0;", CInt(objPrimaryKey))
     End Function
 
     '戻値：Retry=画面に留まる OK=保存した Ignore=保存しなかった
@@ -169,7 +169,7 @@ Public Class frmPaySlip
         If shtEntryMode = 0 Then blnError = fncRecordLockControl(Cnn, "Write", cntLockTable).Length <> 0
         If Not blnError Then blnError = subSlipDelete()
         If Not blnError Then
-            blnError = fncSlipExcute("INSERT INTO T_PaySlip(SlipCode, OutDate, SupplierCode, PayTotal, Memo1, WeDemandDate, " & _
+            blnError = pglParameterExcute("INSERT INTO T_PaySlip(SlipCode, OutDate, SupplierCode, PayTotal, Memo1, WeDemandDate, " & _
                 "EntryDate, EditDate, EditUser, LockUser) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p8);", _
                 intCode, CDate(txtOutDate.inpExValue), usrSupplier.intSupplierCode, CInt(fncSlipTotal()), _
                 txtMemo1.inpExValue, fncSlipDemandDate(txtOutDate.inpExValue, usrSupplier.shtDemandDay), objEntryDate, Now, strComputerName)
@@ -179,7 +179,7 @@ Public Class frmPaySlip
             With ksgList
                 If fncNumericConvert(.Cell(shtRow, 2).Value) <> 0 Then
                     shtSerialNo += 1
-                    blnError = fncSlipExcute("INSERT INTO T_PayDetails(SlipCode, SerialNo, PayType, ItemPrice, ItemNote) VALUES (@p0, @p1, @p2, @p3, @p4);", _
+                    blnError = pglParameterExcute("INSERT INTO T_PayDetails(SlipCode, SerialNo, PayType, ItemPrice, ItemNote) VALUES (@p0, @p1, @p2, @p3, @p4);", _
                         intCode, CInt(shtSerialNo), 10 + Array.IndexOf(strClassName, fncStringConvert(.Cell(shtRow, 1).Value)), _
                         CInt(fncNumericConvert(.Cell(shtRow, 2).Value)), fncStringConvert(.Cell(shtRow, 3).Value))
                 End If

@@ -133,7 +133,7 @@ Partial Public Class frmSalesSlip
     '------------------------------------------------------------------------------------------------------------------------
     Private Sub subSlipCodeOpen(ByVal strCode As String, ByVal strCaption As String)
         If strCode.Length = 0 Then Exit Sub
-        If fncParameterTable("SELECT SlipCode FROM T_SalesSlip WHERE SlipCode=@p0;", strCode).Rows.Count Then
+        If fncParameterTableGet("SELECT SlipCode FROM T_SalesSlip WHERE SlipCode=@p0;", strCode).Rows.Count Then
             Call subSQL(strCode)
         Else
             Call MessageBox.Show(strCode & "を発見出来ませんでした", strCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -204,7 +204,7 @@ Partial Public Class frmSalesSlip
                     Call usrGetItem.Read()
                     usrGetItem.Subtraction()
                     blnError = usrYearPrice.DataSave() OrElse usrGetItem.DataSave() OrElse
-                        fncParameterExcute("DELETE FROM T_SalesSlipDetail WHERE SlipCode=@p0; DELETE FROM T_SalesSlip WHERE SlipCode=@p0;", objPrimaryKey.ToString)
+                        pglParameterExcute("DELETE FROM T_SalesSlipDetail WHERE SlipCode=@p0; DELETE FROM T_SalesSlip WHERE SlipCode=@p0;", objPrimaryKey.ToString)
                 End If
                 If blnError Then
                     Call pglRollbackTransaction(Cnn)

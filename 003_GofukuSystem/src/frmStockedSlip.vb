@@ -124,7 +124,7 @@ Public Class frmStockedSlip
     End Function
 
     Private Function subSlipDelete() As Boolean
-        Return fncSlipExcute("DELETE FROM T_StockedSlip WHERE SlipCode = ANY(@p0);", intSlipCodes)
+        Return pglParameterExcute("DELETE FROM T_StockedSlip WHERE SlipCode = ANY(@p0);", intSlipCodes)
     End Function
 
     '行ごとに伝票番号を付けて書く(新しい行は最大値+1)。戻値：Retry=画面に留まる OK=保存した Ignore=保存しなかった
@@ -147,7 +147,7 @@ Public Class frmStockedSlip
                     If intCode = 0 Then intCode = intNextCode : intNextCode += 1
                     .Cell(shtRow, 1).Value = intCode
                     lstSlipCodes.Add(intCode)
-                    blnError = fncSlipExcute("INSERT INTO T_StockedSlip(SlipCode, StockItemDate, SupplierCode, ItemCode, ItemNumber, ItemName, ItemUnit, " & _
+                    blnError = pglParameterExcute("INSERT INTO T_StockedSlip(SlipCode, StockItemDate, SupplierCode, ItemCode, ItemNumber, ItemName, ItemUnit, " & _
                         "ItemCount, ItemCost, SalesPrice, ItemComment1, ItemComment2, EntryDate, EditDate, EditUser) " & _
                         "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p12, @p13);", _
                         intCode, CDate(txtStockItemDate.inpExValue), usrSupplier.intSupplierCode, CInt(fncNumericConvert(.Cell(shtRow, 2).Value)), _

@@ -164,7 +164,7 @@ Public Class frmSupplierSlip
     End Function
 
     Private Function subSlipDelete() As Boolean
-        Return fncSlipExcute("DELETE FROM T_SupplierSlipDetail WHERE SlipCode=@p0; DELETE FROM T_SupplierSlip WHERE SlipCode=@p0;", CInt(objPrimaryKey))
+        Return pglParameterExcute("DELETE FROM T_SupplierSlipDetail WHERE SlipCode=@p0; DELETE FROM T_SupplierSlip WHERE SlipCode=@p0;", CInt(objPrimaryKey))
     End Function
 
     '戻値：Retry=画面に留まる OK=保存した Ignore=保存しなかった
@@ -181,7 +181,7 @@ Public Class frmSupplierSlip
         If Not blnError Then blnError = subSlipDelete()
         If Not blnError Then
             subSlipTotalRefresh()
-            blnError = fncSlipExcute("INSERT INTO T_SupplierSlip(SlipCode, SlipDate, SupplierCode, SupplierSlipCode, DetailPrice, InTaxPrice, " & _
+            blnError = pglParameterExcute("INSERT INTO T_SupplierSlip(SlipCode, SlipDate, SupplierCode, SupplierSlipCode, DetailPrice, InTaxPrice, " & _
                 "TaxOutPrice, TaxPrice, SlipTaxPercent, WeDemandDate, EntryDate, EditDate, EditUser, LockUser) " & _
                 "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p12);", _
                 intCode, CDate(txtSlipDate.inpExValue), usrSupplier.intSupplierCode, txtSupplierSlipCode.inpExValue, _
@@ -194,7 +194,7 @@ Public Class frmSupplierSlip
             With ksgList
                 If fncStringConvert(.Cell(shtRow, 1).Value).Length Then
                     shtSerialNo += 1
-                    blnError = fncSlipExcute("INSERT INTO T_SupplierSlipDetail(SlipCode, SerialNo, TaxClass, ItemCode, ItemNumber, ItemName, ItemUnit, " & _
+                    blnError = pglParameterExcute("INSERT INTO T_SupplierSlipDetail(SlipCode, SerialNo, TaxClass, ItemCode, ItemNumber, ItemName, ItemUnit, " & _
                         "ItemCost, ItemCount, ItemComment, SalesPrice) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10);", _
                         intCode, CInt(shtSerialNo), CInt(fncTaxInputModeCodeGet(fncStringConvert(.Cell(shtRow, 8).Value))), _
                         CInt(fncNumericConvert(.Cell(shtRow, 1).Value)), fncStringConvert(.Cell(shtRow, 2).Value), _

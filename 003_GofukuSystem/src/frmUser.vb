@@ -91,39 +91,6 @@ Partial Public Class frmUser
         End If
     End Sub
 
-    '   パラメータ付きSQLのコマンドを作る(空文字はNull)
-    Private Function fncSqlCommand(ByVal strSQL As String, ByVal objValues() As Object) As NpgsqlCommand
-        Dim npgCommand As New NpgsqlCommand(strSQL, Cnn)
-        For intIndex As Integer = 0 To objValues.Length - 1
-            Dim objValue As Object = objValues(intIndex)
-            If objValue Is Nothing OrElse (TypeOf objValue Is String AndAlso CStr(objValue).Length = 0) Then objValue = DBNull.Value
-            npgCommand.Parameters.AddWithValue("p" & intIndex, objValue)
-        Next
-        Return npgCommand
-    End Function
-
-    Private Function fncSqlTable(ByVal strSQL As String, ByVal ParamArray objValues() As Object) As DataTable
-        Dim tblResult As New DataTable
-        Using npgAdapter As New NpgsqlDataAdapter(fncSqlCommand(strSQL, objValues))
-            npgAdapter.Fill(tblResult)
-        End Using
-        Return tblResult
-    End Function
-
-    '   戻値：エラーの時True
-    Private Function fncSqlExcute(ByVal strSQL As String, ByVal ParamArray objValues() As Object) As Boolean
-        Try
-            Using npgCommand As NpgsqlCommand = fncSqlCommand(strSQL, objValues)
-                npgCommand.ExecuteNonQuery()
-            End Using
-        Catch ex As NpgsqlException
-            Cursor = Cursors.Default
-            MessageBox.Show(ex.Message, strMessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Hand)
-            Return True
-        End Try
-        Return False
-    End Function
-
     '   コードの表示(0は空欄)
     Private Function fncCodeText(ByVal objValue As Object) As String
         Return IIf(fncNumericConvert(objValue) = 0, "", fncStringConvert(objValue))
@@ -133,7 +100,7 @@ Partial Public Class frmUser
     Private Function fncMasterListGet(ByVal strView As String, ByRef htCode As Hashtable) As String
         Dim strList As String = ""
         htCode = New Hashtable
-        For Each rowMaster As DataRow In fncSqlTable("SELECT MasterCode, MasterName FROM " & strView & " ORDER BY MasterCode;").Rows
+        For Each rowMaster As DataRow In fncParameterTableGet("SELECT MasterCode, MasterName FROM " & strView & " ORDER BY MasterCode;").Rows
             htCode(rowMaster("MasterName").ToString) = CShort(rowMaster("MasterCode"))
             strList &= "|" & rowMaster("MasterName").ToString
         Next
@@ -179,7 +146,7 @@ Partial Public Class frmUser
             usrUserMenber(shtIndex).Initialize()
         Next
 
-        Dim tblUser As DataTable = fncSqlTable("SELECT u.*, c.MenberName AS ChageMenberName, i.MenberName AS IntroductionMenberName, " & _
+        Dim tblUser As DataTable = fncParameterTableGet("SELECT u.*, c.MenberName AS ChageMenberName, i.MenberName AS IntroductionMenberName, " & _
             "h.MasterName AS HouseRengeName FROM T_User u LEFT JOIN T_Menber c ON c.MenberCode = u.ChageMenberCode " & _
             "LEFT JOIN T_Menber i ON i.MenberCode = u.IntroductionMenberCode " & _
             "LEFT JOIN T_Master h ON h.MasterCode = 100 + u.HouseRenge AND u.HouseRenge > 0 WHERE u.UserCode = @p0;", strCode)
@@ -223,7 +190,7 @@ Partial Public Class frmUser
 
             '家族(寸法・購入品は固定長の文字列に揃える)
             Dim shtRow As Short = 0
-            For Each rowMenber As DataRow In fncSqlTable("SELECT m.*, r.MasterName AS RelationName, j.MasterName AS JobName FROM T_UserMenber m " & _
+            For Each rowMenber As DataRow In fncParameterTableGet("SELECT m.*, r.MasterName AS RelationName, j.MasterName AS JobName FROM T_UserMenber m " & _
                     "LEFT JOIN T_Master r ON r.MasterCode = 200 + m.RelationCode AND m.RelationCode > 0 " & _
                     "LEFT JOIN T_Master j ON j.MasterCode = 300 + m.JobCode AND m.JobCode > 0 " & _
                     "WHERE m.UserCode = @p0 ORDER BY m.UserMenberIndex;", strCode).Rows
@@ -308,17 +275,17 @@ Partial Public Class frmUser
         Call pglBeginTransaction(Cnn)
 
         If shtEntryMode = 0 Then
-            blnError = fncSqlExcute("INSERT INTO T_User(UserCode, EntryDate) VALUES (@p0, @p1);", strCode, Now)
+            blnError = pglParameterExcute("INSERT INTO T_User(UserCode, EntryDate) VALUES (@p0, @p1);", strCode, Now)
         ElseIf strCode <> objPrimaryKey.ToString Then
             '電話番号の変更は顧客の伝票・ローンのコードも書き換える
             For Each strTable As String In strUserCodeTable
-                blnError = fncSqlExcute("UPDATE " & strTable & " SET UserCode = @p0 WHERE UserCode = @p1;", strCode, objPrimaryKey)
+                blnError = pglParameterExcute("UPDATE " & strTable & " SET UserCode = @p0 WHERE UserCode = @p1;", strCode, objPrimaryKey)
                 If blnError Then Exit For
             Next
         End If
 
         If Not blnError Then
-            blnError = fncSqlExcute("UPDATE T_User SET UserControlCode=@p1, ChageMenberCode=@p2, IntroductionMenberCode=@p3, HouseRenge=@p4, " & _
+            blnError = pglParameterExcute("UPDATE T_User SET UserControlCode=@p1, ChageMenberCode=@p2, IntroductionMenberCode=@p3, HouseRenge=@p4, " & _
                 "HouseMark=@p5, ZipCode=@p6, Address1=@p7, Address2=@p8, AriaCode=@p9, Check1=@p10, Check2=@p11, Check3=@p12, Comment=@p13, " & _
                 "DemandSendName=@p14, GuidanceSendName=@p15, DocumentSendName=@p16, BankClass=@p17, PayType=@p18, BankName=@p19, " & _
                 "BankCode=@p20, BankEntryName=@p21, SalesYear1=@p22, SalesPrice1=@p23, SalesYear2=@p24, SalesPrice2=@p25, " & _
@@ -338,13 +305,13 @@ Partial Public Class frmUser
         End If
 
         '家族は入れ替え(氏名のある行を詰めて登録)
-        If Not blnError Then blnError = fncSqlExcute("DELETE FROM T_UserMenber WHERE UserCode = @p0;", strCode)
+        If Not blnError Then blnError = pglParameterExcute("DELETE FROM T_UserMenber WHERE UserCode = @p0;", strCode)
         Dim shtIndex As Short = 0
         For shtRow As Short = 0 To cntFamilyMax - 1
             If blnError Then Exit For
             With usrUserMenber(shtRow)
                 If .strUserName.Length Then
-                    blnError = fncSqlExcute("INSERT INTO T_UserMenber(UserCode, UserMenberIndex, UserName, Berthday, RelationCode, JobCode, " & _
+                    blnError = pglParameterExcute("INSERT INTO T_UserMenber(UserCode, UserMenberIndex, UserName, Berthday, RelationCode, JobCode, " & _
                         "MenberComment, GroupupYear, GagePoint, GageSize, GageComment, GetItem) " & _
                         "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11);", _
                         strCode, CInt(shtIndex), .strUserName, If(IsDate(.strBerthday), CObj(CDate(.strBerthday)), DBNull.Value), _
@@ -618,7 +585,7 @@ Partial Public Class frmUser
         End With
         Dim strCode As String = fncStringConvert(Me.Tag)
         If strCode.Length Then
-            If fncSqlTable("SELECT UserCode FROM T_User WHERE UserCode = @p0;", strCode).Rows.Count Then
+            If fncParameterTableGet("SELECT UserCode FROM T_User WHERE UserCode = @p0;", strCode).Rows.Count Then
                 subSQL(strCode)
             Else
                 MessageBox.Show(strCode & "を発見出来ませんでした", strMessageCaption & "検索", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -670,8 +637,8 @@ Partial Public Class frmUser
             Dim blnError As Boolean = False
             If shtEntryMode <> 0 Then
                 Call pglBeginTransaction(Cnn)
-                blnError = fncSqlExcute("DELETE FROM T_UserMenber WHERE UserCode = @p0;", objPrimaryKey)
-                If Not blnError Then blnError = fncSqlExcute("DELETE FROM T_User WHERE UserCode = @p0;", objPrimaryKey)
+                blnError = pglParameterExcute("DELETE FROM T_UserMenber WHERE UserCode = @p0;", objPrimaryKey)
+                If Not blnError Then blnError = pglParameterExcute("DELETE FROM T_User WHERE UserCode = @p0;", objPrimaryKey)
                 If blnError Then
                     Call pglRollbackTransaction(Cnn)
                 Else
@@ -731,7 +698,7 @@ Partial Public Class frmUser
         Dim strMessage As String = ""
         Dim usrCrjitCalc As New usrCrjitCalcTag
         Dim dteThisMonth As Date = CDate(Now.ToString("yyyy/MM") & "/01")
-        For Each rowCrjit As DataRow In fncSqlTable("SELECT CrjitNumber, CrjitCounter, CrjitStartDate, CrjitBoonthAddMonth, CrjitBoonthAddPrice, CrjitPayPrice, CrjitComment " & _
+        For Each rowCrjit As DataRow In fncParameterTableGet("SELECT CrjitNumber, CrjitCounter, CrjitStartDate, CrjitBoonthAddMonth, CrjitBoonthAddPrice, CrjitPayPrice, CrjitComment " & _
                 "FROM T_UserCrjit WHERE UserCode = @p0 UNION ALL SELECT d.CrjitNumber, d.CrjitCounter, d.CrjitStartDate, d.CrjitBoonthAddMonth, " & _
                 "d.CrjitBoonthAddPrice, d.CrjitPayPrice, d.CrjitComment FROM T_MoneySlip s JOIN T_MoneyDetails d ON d.SlipCode = s.SlipCode " & _
                 "WHERE s.UserCode = @p0 AND d.CrjitCounter > 0 ORDER BY 3;", strCode).Rows
