@@ -832,7 +832,7 @@ Module basGofukuSystem
         Dim tblTable As DataTable
 
         '   フォルダーのチェック
-        If System.IO.Directory.Exists(strFilePath) = False Then
+        If System.IO.Directory.Exists(LCase(strFilePath)) = False Then
             Return ("フォルダーが存在しません")
         End If
 

@@ -43,6 +43,7 @@ Public Class frmBackup
         Dim n As Int16
 
         hstTable = New Hashtable()
+        If Directory.Exists(lblFilePath.Text) = False Then Return "フォルダーが存在しません"
 
         strSQL = "select TableName from pg_tables where tablename like 't_%' order by tablename;"
 
@@ -115,7 +116,7 @@ Public Class frmBackup
                 End If
                 ' COPY FROM a file is read by the PostgreSQL server, not this PC, so the folder
                 ' must be reachable from the server. This is why a remote server needs a UNC path.
-                strFileName = Replace(lblFilePath.Text, "\", "/") & strErrMsg & ".CSV"
+                strFileName = LCase(Replace(lblFilePath.Text, "\", "/") & strErrMsg & ".CSV")
                 strSQL = "Copy """ & Replace(strErrMsg, """", """""") & """ FROM '" & Replace(strFileName, "'", "''") & "' CSV HEADER;"
                 duplicFlag = pglExcute(cn, strSQL)
                 If duplicFlag = True Then
@@ -193,7 +194,7 @@ Public Class frmBackup
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim cn As NpgsqlConnection = pglCnn(usrEnviron(1).strValue, LCase("DataDB"), "postgres", "YOUR_DB_PASSWORD")
+        Dim cn As NpgsqlConnection = pglCnn(usrEnviron(1).strValue, LCase("DataDB"), "postgres", "password")
 
         Dim strErrMsg As String
 

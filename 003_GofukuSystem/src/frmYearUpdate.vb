@@ -28,10 +28,10 @@ Public Class frmYearUpdate
         End If
 
         '指定されたフォルダがない場合にはエラーとする
-        If System.IO.Directory.Exists(strPath) = False Then Return True
+        If System.IO.Directory.Exists(LCase(strPath)) = False Then Return True
 
         'サーバーデータベース接続
-        cnn = pglCnn(usrEnviron(1).strValue, LCase("DataDB"), "postgres", "YOUR_DB_PASSWORD")
+        cnn = pglCnn(usrEnviron(1).strValue, LCase("DataDB"), "postgres", "password")
 
         'データベース内のトランザクションに関連するテーブル名の一覧を作成
         strSQL = "select TableName from pg_tables where tablename like " & "'" & "t" & "_" & "%" & "'" & " order by tablename;"
@@ -369,7 +369,7 @@ Public Class frmYearUpdate
                         subProcessStatus("売掛金の更新", dtsGet.Tables(0).Rows.Count - intCounter)
 
                         strSQL = "UPDATE T_User Set CarryOver=" & fncNumericConvert(.Rows(intCounter).Item("Carry")) & _
-                            "WHERE UserCode=" & fncDatabaseString(.Rows(intCounter).Item("UserCode"), False) & ";"
+                            " WHERE UserCode=" & fncDatabaseString(.Rows(intCounter).Item("UserCode"), False) & ";"
                         blnCallBack = pglExcute(Cnn, strSQL)
                         If blnCallBack = True Then
                             Return True
@@ -497,7 +497,7 @@ Public Class frmYearUpdate
 
                         '買掛金の更新
                         strSQL = "UPDATE T_Supplier Set CarryOver=" & fncNumericConvert(.Rows(intCounter).Item("CarryOver")) & _
-                            "WHERE SupplierCode=" & .Rows(intCounter).Item("SupplierCode") & ";"
+                            " WHERE SupplierCode=" & .Rows(intCounter).Item("SupplierCode") & ";"
                         blnCallBack = pglExcute(Cnn, strSQL)
                         If blnCallBack = True Then Exit For
 
