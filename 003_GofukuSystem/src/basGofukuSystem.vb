@@ -541,7 +541,7 @@ Module basGofukuSystem
 
             Case "商品名"
                 strSQL = "SELECT ItemCode AS Code, ItemName AS Name FROM T_Item WHERE ItemCode = " & _
-                         "(SELECT MIN(ItemCode) FROM T_Item) " & _
+                         "(SELECT MIN(ItemCode) FROM T_Item WHERE ItemCode > 0) " & _
                          "UNION ALL SELECT ItemCode, ItemName FROM T_Item WHERE ItemCode = " & _
                          "(SELECT MAX(ItemCode) FROM T_Item) " & _
                          "ORDER BY Code;"

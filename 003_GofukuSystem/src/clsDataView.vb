@@ -243,6 +243,9 @@ Public Class clsDataView
                 End If
                 'データソース リスト内のデータ項目の名前
                 .DataPropertyName = usrGridColumns.strFields(j)
+                ' Mono sorts by the field of exactly this spelling, so the table's field (lower
+                ' case from PostgreSQL) takes the layout's spelling.
+                If tbl.Columns.Contains(.DataPropertyName) Then tbl.Columns(.DataPropertyName).ColumnName = .DataPropertyName
             End With
         Next j
         '主キーフィールドが存在しない時は背景に追加

@@ -493,7 +493,7 @@ Public Class frmExport
             subGridTransfer(11, 0, "続柄", "RelationName", blnDefaultChecked(11))
             subGridTransfer(12, 0, "職業", "JobName", blnDefaultChecked(12))
             subGridTransfer(13, 0, "個人摘要", "MenberComment", blnDefaultChecked(13))
-            subGridTransfer(14, 0, "寸法", "GageSize", blnDefaultChecked(15))
+            subGridTransfer(14, 0, "寸法", "GageSize", blnDefaultChecked(14))
         End If
 
         Return udtReturn
@@ -542,10 +542,10 @@ Public Class frmExport
             blnDefaultChecked = fncExportItemRead(udtReturn.shtRecordIndex, strExportFile)
 
             subGridRowsCountSet(16)
-            subGridTransfer(0, 0, "管理番号", "UserControlCode", blnDefaultChecked(1))
-            subGridTransfer(1, 0, "〒", "ZipCode", blnDefaultChecked(2))
-            subGridTransfer(2, 0, "住所", "Address", blnDefaultChecked(3))
-            subGridTransfer(3, 0, "電話番号", "TelNo", blnDefaultChecked(0))
+            subGridTransfer(0, 0, "管理番号", "UserControlCode", blnDefaultChecked(0))
+            subGridTransfer(1, 0, "〒", "ZipCode", blnDefaultChecked(1))
+            subGridTransfer(2, 0, "住所", "Address", blnDefaultChecked(2))
+            subGridTransfer(3, 0, "電話番号", "TelNo", blnDefaultChecked(3))
             subGridTransfer(4, 0, "住居", "HouseRengeName", blnDefaultChecked(4))
             subGridTransfer(5, 0, "担当者", "ChageMenberName", blnDefaultChecked(5))
             subGridTransfer(6, 0, "紹介者", "IntroductionMenberName", blnDefaultChecked(6))
@@ -692,15 +692,15 @@ Public Class frmExport
 
             subGridRowsCountSet(10)
             subGridTransfer(0, 0, "伝票番号", "SlipCode", blnDefaultChecked(0))
-            subGridTransfer(1, 0, "売上日", "SlipDate", blnDefaultChecked(2))
-            subGridTransfer(2, 0, "顧客コード", "UserCode", blnDefaultChecked(3))
-            subGridTransfer(3, 0, "顧客名", "UserName", blnDefaultChecked(4))
-            subGridTransfer(4, 0, "商品コード", "GoodsCode", blnDefaultChecked(6))
-            subGridTransfer(5, 0, "商品名", "ItemName", blnDefaultChecked(7))
-            subGridTransfer(6, 0, "単位", "ItemUnit", blnDefaultChecked(4))
-            subGridTransfer(7, 0, "数量", "ItemCount", blnDefaultChecked(8))
-            subGridTransfer(8, 0, "単価", "ItemCost", blnDefaultChecked(9))
-            subGridTransfer(9, 0, "金額", "ItemPrice", blnDefaultChecked(10))
+            subGridTransfer(1, 0, "売上日", "SlipDate", blnDefaultChecked(1))
+            subGridTransfer(2, 0, "顧客コード", "UserCode", blnDefaultChecked(2))
+            subGridTransfer(3, 0, "顧客名", "UserName", blnDefaultChecked(3))
+            subGridTransfer(4, 0, "商品コード", "GoodsCode", blnDefaultChecked(4))
+            subGridTransfer(5, 0, "商品名", "ItemName", blnDefaultChecked(5))
+            subGridTransfer(6, 0, "単位", "ItemUnit", blnDefaultChecked(6))
+            subGridTransfer(7, 0, "数量", "ItemCount", blnDefaultChecked(7))
+            subGridTransfer(8, 0, "単価", "ItemCost", blnDefaultChecked(8))
+            subGridTransfer(9, 0, "金額", "ItemPrice", blnDefaultChecked(9))
         End If
 
         Return udtReturn
