@@ -21,6 +21,7 @@ Public Class MenuTests
             program.WaitExit()
         End Using
         Directory.CreateDirectory(AppDataFolder)
+        WriteEnviron()
         File.Copy(Path.Combine(config, "GofukuSystem", "Environ.xml"), Path.Combine(AppDataFolder, "Environ.xml"), True)
         Assert.Contains("<Value>" & DbHost & "</Value>", File.ReadAllText(Path.Combine(AppDataFolder, "Environ.xml")))
 
@@ -95,6 +96,41 @@ Public Class MenuTests
                Pump()
                Assert.Equal(Color.Red.ToArgb, menu.cmdItemEntry.BackColor.ToArgb)
                menu.Close()
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StartUpSettingOpensTheAllCustomerListOnTheNextStart()
+        DbReset()
+        Sql("INSERT INTO T_Company(Name) VALUES ('テスト呉服店')")
+        WriteEnviron()
+        ResetDialogs()
+        OnDialog(Sub(f)
+                     Dim startUp As GofukuSystem.frmStartUp = f
+                     startUp.chkAllUserList.Checked = True
+                     startUp.cmdOK.PerformClick()
+                 End Sub)
+        Ui(Sub()
+               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
+               menu.Show()
+               Pump()
+               menu.cmdStartup.PerformClick()
+               Assert.False(GofukuSystem.frmList.AllUserInstance.Visible)
+               menu.Close()
+               Pump()
+           End Sub)
+        Using saved As New DataSet
+            saved.ReadXml(Path.Combine(AppDataFolder, "Environ.xml"))
+            Assert.Equal("1", saved.Tables(0).Rows(19)(0))
+        End Using
+        Ui(Sub()
+               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
+               menu.Show()
+               Pump()
+               Assert.True(GofukuSystem.frmList.AllUserInstance.Visible)
+               GofukuSystem.frmList.AllUserInstance.Close()
+               menu.Close()
+               Pump()
            End Sub)
     End Sub
 

@@ -191,6 +191,8 @@ Public Module TestEnv
             Next
             ds.WriteXml(Path.Combine(AppDataFolder, "Environ.xml"), XmlWriteMode.WriteSchema)
         End Using
+        ' the program adds each read to the rows it read before; start it afresh as a new process would
+        CType(GetType(GofukuSystem.frmSelect).Assembly.GetType("GofukuSystem.basUtility").GetField("dsetEnvironValue", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), DataSet).Tables.Clear()
     End Sub
 
 End Module
