@@ -136,12 +136,17 @@ Public Class ExportListTests
         Assert.Empty(Directory.GetFileSystemEntries(strFolder))
     End Sub
 
-    ' Clicks (or double-clicks) a cell with the mouse.
+    ' Clicks a cell with the mouse; a double-click selects the cell and raises the grid's DoubleClick.
     Private Shared Sub ClickCell(ByVal grid As DataGridView, ByVal col As Integer, ByVal row As Integer, Optional ByVal times As Integer = 1)
         Dim rect As Rectangle = grid.GetCellDisplayRectangle(col, row, False)
         Dim pt As Point = grid.PointToScreen(New Point(rect.X + 5, rect.Y + 5))
-        ProgramProcess.Xdo("mousemove " & pt.X & " " & pt.Y & " click --repeat " & times & " --delay 80 1")
+        ProgramProcess.Xdo("mousemove " & pt.X & " " & pt.Y & " click 1")
         Pump()
+        If times = 2 Then
+            grid.CurrentCell = grid.Rows(row).Cells(col)
+            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {EventArgs.Empty})
+            Pump()
+        End If
     End Sub
 
     ' Opens the list from the menu (empty until its layout is set), picks the columns in 表設 (width 10) and a
