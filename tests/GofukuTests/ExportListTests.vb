@@ -184,10 +184,15 @@ Public Class ExportListTests
                                 Dim list = OpenList(menu.cmdAllUserList, "全顧客名簿", "電話番号", "名簿", "氏名", "電話番号")
                                 rows.Add(Shown(list))
                                 ' filter: 031 typed into the 電話番号 cell, then a click on another cell
+                                list.grdFilter.Focus()
+                                list.grdFilter.CurrentCell = list.grdFilter(2, 0)
+                                list.grdFilter.BeginEdit(True)
+                                Pump()
                                 ProgramProcess.Xdo("windowfocus " & list.Handle.ToInt64)
-                                ClickCell(list.grdFilter, 2, 0)
                                 ProgramProcess.Xdo("type --delay 80 031")
-                                ClickCell(list.grdFilter, 1, 0)
+                                Pump()
+                                list.grdFilter.CurrentCell = list.grdFilter(1, 0)
+                                Pump()
                                 rows.Add(Shown(list))
                                 ClickCell(list.grdList, 1, 0, 2)
                                 Dim user = Application.OpenForms.OfType(Of GofukuSystem.frmUser).Single
