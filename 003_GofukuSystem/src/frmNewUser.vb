@@ -1,4 +1,3 @@
-Option Explicit On
 ''' <summary>
 ''' Prospective customer entry (新規名簿登録). One T_NewUser row with its family in
 ''' T_NewUserMenber; the family is held in usrNewUserMenber while the screen is open, where
