@@ -1,10 +1,10 @@
 ''' <summary>
-''' Master lists for the new-customer screens.
+''' Master lists for the customer and new-customer screens.
 ''' </summary>
 Module basNewUser
 
     ''' <summary>
-    ''' Names of a master list (Q_BloodList, Q_JobList) for a grid combo with their codes in
+    ''' Names of a master list (Q_BloodList, Q_JobList) for a grid combo, with their codes in
     ''' shtCode; index 0 is the blank entry, code 0.
     ''' </summary>
     Public Function fncMasterListGet(ByVal strListName As String, ByRef shtCode() As Short) As String()

@@ -6,6 +6,15 @@ Imports EvrenexSolutions.KsGrid
 Imports DataGridViewEx
 
 Public Class clsDataView
+    ''' <summary>
+    ''' Mono sorts by the field of exactly the column's spelling, so the table's fields (lower case
+    ''' from PostgreSQL) take the spelling of the grid's columns.
+    ''' </summary>
+    Public Shared Sub dgvFieldNameSet(ByVal grd As DataGridView, ByVal tbl As DataTable)
+        For Each dgvCol As DataGridViewColumn In grd.Columns
+            If tbl.Columns.Contains(dgvCol.DataPropertyName) Then tbl.Columns(dgvCol.DataPropertyName).ColumnName = dgvCol.DataPropertyName
+        Next
+    End Sub
     '列の文字寄せ(DataGridViewContentAlignmentの値)
     Public Enum Alignment As Short
         Left = DataGridViewContentAlignment.MiddleLeft
@@ -243,11 +252,9 @@ Public Class clsDataView
                 End If
                 'データソース リスト内のデータ項目の名前
                 .DataPropertyName = usrGridColumns.strFields(j)
-                ' Mono sorts by the field of exactly this spelling, so the table's field (lower
-                ' case from PostgreSQL) takes the layout's spelling.
-                If tbl.Columns.Contains(.DataPropertyName) Then tbl.Columns(.DataPropertyName).ColumnName = .DataPropertyName
             End With
         Next j
+        dgvFieldNameSet(grd, tbl)
         '主キーフィールドが存在しない時は背景に追加
         If shtPkField < 0 Then
             ' The hidden column keeps the key value on every bound row, so it stays readable

@@ -203,10 +203,7 @@ Public Class frmLedger
                 '各種データ
                 strSQL = subDataSourceGet(strCondition)
                 basUtility.pglCursorOpen(Cnn, strSQL, .strSourceTable, npgDataAdapter, npgDataSet)
-                'フィールド名を列の綴りに合わせる（Monoの並べ替え用、clsDataView参照）
-                For Each dgvCol As DataGridViewColumn In grdList.Columns
-                    If npgDataSet.Tables(.strSourceTable).Columns.Contains(dgvCol.DataPropertyName) Then npgDataSet.Tables(.strSourceTable).Columns(dgvCol.DataPropertyName).ColumnName = dgvCol.DataPropertyName
-                Next
+                clsDataView.dgvFieldNameSet(grdList, npgDataSet.Tables(.strSourceTable))
                 '
                 'データソースの設定
                 grdList.DataSource = npgDataSet.Tables(.strSourceTable)

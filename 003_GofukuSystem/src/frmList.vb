@@ -94,10 +94,7 @@ Public Class frmList
             Dim strSql As String = ("SELECT * FROM " & usrGrid.strSourceTable & IIf(strCondition.Length, " Where " & strCondition, "") & ";")
 
             pglCursorOpen(Cnn, strSql, usrGrid.strSourceTable, npgDataAdapter, npgDataSet)
-            'フィールド名を列の綴りに合わせる（Monoの並べ替え用、clsDataView参照）
-            For Each dgvCol As DataGridViewColumn In grdList.Columns
-                If npgDataSet.Tables(usrGrid.strSourceTable).Columns.Contains(dgvCol.DataPropertyName) Then npgDataSet.Tables(usrGrid.strSourceTable).Columns(dgvCol.DataPropertyName).ColumnName = dgvCol.DataPropertyName
-            Next
+            clsDataView.dgvFieldNameSet(grdList, npgDataSet.Tables(usrGrid.strSourceTable))
 
             grdList.DataSource = npgDataSet.Tables(usrGrid.strSourceTable)
 

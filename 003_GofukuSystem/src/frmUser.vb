@@ -28,8 +28,10 @@ Partial Public Class frmUser
     Private clsSearch As New clsSearch
     Private usrMenber As clsSearch.usrMenberTag
     Private usrMaster As clsSearch.usrMasterTag
-    Private htRelation As Hashtable                 '続柄名→続柄コード
-    Private htJob As Hashtable                      '職業名→職業コード
+    Private strRelationName() As String             '続柄名(0は空白)
+    Private shtRelationCode() As Short
+    Private strJobName() As String                  '職業名(0は空白)
+    Private shtJobCode() As Short
 
     Private shtEntryMode As Short                   '0=新規、1=訂正
     Private blnDataChanged As Boolean = False       'データ変更Flag
@@ -96,17 +98,6 @@ Partial Public Class frmUser
         Return IIf(fncNumericConvert(objValue) = 0, "", fncStringConvert(objValue))
     End Function
 
-    '   マスタの名称一覧("|"区切り、先頭は空欄)とコードのハッシュテーブルを作る
-    Private Function fncMasterListGet(ByVal strView As String, ByRef htCode As Hashtable) As String
-        Dim strList As String = ""
-        htCode = New Hashtable
-        For Each rowMaster As DataRow In fncParameterTableGet("SELECT MasterCode, MasterName FROM " & strView & " ORDER BY MasterCode;").Rows
-            htCode(rowMaster("MasterName").ToString) = CShort(rowMaster("MasterCode"))
-            strList &= "|" & rowMaster("MasterName").ToString
-        Next
-        Return strList
-    End Function
-
     '   家族グリッドの内容を usrUserMenber に移す(寸法・購入品はそのまま)
     Private Sub subGridBufferSet()
         ksgList.SetNoFocus()
@@ -114,8 +105,8 @@ Partial Public Class frmUser
             With usrUserMenber(shtRow - 1)
                 .strUserName = fncStringConvert(ksgList.Cell(shtRow, 1).Value)
                 .strBerthday = fncStringConvert(ksgList.Cell(shtRow, 2).Value)
-                .shtRelationCode = CShort(fncNumericConvert(htRelation(fncStringConvert(ksgList.Cell(shtRow, 3).Value))))
-                .shtJobCode = CShort(fncNumericConvert(htJob(fncStringConvert(ksgList.Cell(shtRow, 4).Value))))
+                .shtRelationCode = shtRelationCode(Math.Max(Array.IndexOf(strRelationName, fncStringConvert(ksgList.Cell(shtRow, 3).Value)), 0))
+                .shtJobCode = shtJobCode(Math.Max(Array.IndexOf(strJobName, fncStringConvert(ksgList.Cell(shtRow, 4).Value)), 0))
                 .shtGroupupYear = CShort(fncNumericConvert(ksgList.Cell(shtRow, 5).Value))
                 .strMenberComment = fncStringConvert(ksgList.Cell(shtRow, 6).Value)
             End With
@@ -368,8 +359,10 @@ Partial Public Class frmUser
         usrGrid.Initialize(6)
         usrGrid.Add(0, "氏名", "UserName", "String", 20, "", 4, 12, 0, False, 16, Nothing)
         usrGrid.Add(1, "生年月日", "Berthday", "DateTime", 10, "", 3, 9, 0, False, 16, Nothing)
-        usrGrid.Add(2, "続柄", "RelationName", "String", 10, "", 3, 7, 1, False, 16, fncMasterListGet("Q_BloodList", htRelation))
-        usrGrid.Add(3, "職業", "JobName", "String", 10, "", 3, 8, 1, False, 16, fncMasterListGet("Q_JobList", htJob))
+        strRelationName = fncMasterListGet("Q_BloodList", shtRelationCode)
+        strJobName = fncMasterListGet("Q_JobList", shtJobCode)
+        usrGrid.Add(2, "続柄", "RelationName", "String", 10, "", 3, 7, 1, False, 16, Join(strRelationName, "|"))
+        usrGrid.Add(3, "職業", "JobName", "String", 10, "", 3, 8, 1, False, 16, Join(strJobName, "|"))
         usrGrid.Add(4, "成人年", "GroupupYear", "Int32", 4, "", 3, 5, 0, False, 64, Nothing)
         usrGrid.Add(5, "摘要", "MenberComment", "String", 100, "", 4, 29, 0, False, 16, Nothing)
         Call clsList.KsGridSingleLineAttch(ksgList, cntFamilyMax, True, usrGrid, False)

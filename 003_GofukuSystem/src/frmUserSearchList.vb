@@ -113,10 +113,7 @@ Public Class frmUserSearchList
             strSQL = "SELECT * FROM " & usrGrid.strSourceTable & IIf(strCondition.Length <> 0, " Where " & strCondition, "") & ";"
 
             pglCursorOpen(Cnn, strSQL, usrGrid.strSourceTable, npgDataAdapter, npgDataSet)
-            'フィールド名を列の綴りに合わせる（Monoの並べ替え用、clsDataView参照）
-            For Each dgvCol As DataGridViewColumn In grdList.Columns
-                If npgDataSet.Tables(usrGrid.strSourceTable).Columns.Contains(dgvCol.DataPropertyName) Then npgDataSet.Tables(usrGrid.strSourceTable).Columns(dgvCol.DataPropertyName).ColumnName = dgvCol.DataPropertyName
-            Next
+            clsDataView.dgvFieldNameSet(grdList, npgDataSet.Tables(usrGrid.strSourceTable))
             grdList.DataSource = npgDataSet.Tables(usrGrid.strSourceTable)
 
             If usrGrid.strSortCaption.Length <> 0 Then
@@ -405,10 +402,7 @@ Public Class frmUserSearchList
 
         pglCursorOpen(Cnn, strSQL, "Q_UserSearchList", npgDataAdapter, npgDataSet)
         clsList.dgvFilterLineClear(grdFilter)
-        'フィールド名を列の綴りに合わせる（Monoの並べ替え用、clsDataView参照）
-        For Each dgvCol As DataGridViewColumn In grdList.Columns
-            If npgDataSet.Tables(0).Columns.Contains(dgvCol.DataPropertyName) Then npgDataSet.Tables(0).Columns(dgvCol.DataPropertyName).ColumnName = dgvCol.DataPropertyName
-        Next
+        clsDataView.dgvFieldNameSet(grdList, npgDataSet.Tables(0))
         grdList.DataSource = npgDataSet.Tables(0)
 
         clsCtl.basControlEnabel(Me, True)
