@@ -32,14 +32,10 @@ Public Class ExportListTests
         Directory.CreateDirectory(strFolder)
         WriteEnviron()
         ResetDialogs()
-        Ui(Sub()
-               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
-               menu.Show()
-               Pump()
-               GofukuSystem.usrEnviron(96).strValue = folder & "\"     ' the folder chosen with 保存先
-               body(menu)
-               menu.Close()
-           End Sub)
+        TestEnv.WithMenu(Sub(menu)
+                             GofukuSystem.usrEnviron(96).strValue = folder & "\"     ' the folder chosen with 保存先
+                             body(menu)
+                         End Sub)
     End Sub
 
     ' Picks the kind, marks 出力 on the rows whose caption is listed (captions "" = keep the grid) and runs 実行.

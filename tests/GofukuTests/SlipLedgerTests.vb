@@ -12,12 +12,7 @@ Public Class SlipLedgerTests
             "UPDATE T_Item SET ItemCode = 101, ItemName = '小紋', ItemUnit = '反' WHERE ItemIndex = 1;")
         WriteEnviron()
         ResetDialogs()
-        Ui(Sub()
-               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
-               menu.Show()
-               body(menu)
-               menu.Close()
-           End Sub)
+        TestEnv.WithMenu(body)
     End Sub
 
     ' Types text into a cell through the grid's editor, as a user does.

@@ -4,18 +4,6 @@
 Public Class SystemTests
 
     ' Starts the menu, runs body on the UI thread, closes the menu.
-    Private Shared Sub WithMenu(ByVal body As Action(Of GofukuSystem.frmSelect))
-        Ui(Sub()
-               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
-               menu.Show()
-               Pump(300)
-               Try
-                   body(menu)
-               Finally
-                   menu.Close()
-               End Try
-           End Sub)
-    End Sub
 
     ' A fresh database with a company whose period is 2025/04/01-2026/03/31 (demand day 20).
     Private Shared Sub Prepare()

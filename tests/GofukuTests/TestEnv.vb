@@ -47,6 +47,20 @@ Public Module TestEnv
         Loop
     End Sub
 
+    ''' <summary>Starts the menu (frmSelect) as the program does, runs body with it on the UI thread, then closes it.</summary>
+    Public Sub WithMenu(ByVal body As Action(Of GofukuSystem.frmSelect))
+        Ui(Sub()
+               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
+               menu.Show()
+               Pump()
+               Try
+                   body(menu)
+               Finally
+                   menu.Close()
+               End Try
+           End Sub)
+    End Sub
+
     '---------------------------------------------------------------- dialogs
     ''' <summary>Texts of the message boxes shown, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
