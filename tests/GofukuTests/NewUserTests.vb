@@ -3,7 +3,6 @@ Public Class NewUserTests
 
     Private Sub Prepare()
         DbReset()
-        NpgsqlConnection.ClearAllPools()
         Sql("INSERT INTO T_Company(Name) VALUES ('テスト呉服店')")
         Sql("INSERT INTO T_Menber(MenberCode, MenberName) VALUES (1, '山田')")
         WriteEnviron()

@@ -12,7 +12,6 @@ Public Class ReportTests
     Private Shared Sub Seed()
         If blnSeeded Then Return
         DbReset()
-        NpgsqlConnection.ClearAllPools()    ' the reset ended the pooled sessions
         Dim cn As String = SystemInformation.ComputerName.ToLower
         Sql("INSERT INTO T_Company(Name, StartDate, EndDate) VALUES ('テスト呉服店', '2024-04-01', '2025-03-31');
             INSERT INTO T_Menber(MenberCode, MenberName) VALUES (1, '担当一郎');

@@ -29,7 +29,6 @@ Public Class StockRentalTests
     ' Fresh database with the company (period 2025) and settings.
     Private Sub Reset()
         DbReset()
-        NpgsqlConnection.ClearAllPools()  ' the reset ended the pooled connections of the earlier test
         Sql("INSERT INTO T_Company(Name, StartDate, EndDate) VALUES ('テスト呉服店', '2025-01-01', '2025-12-31')")
         WriteEnviron()
         ResetDialogs()

@@ -4,7 +4,6 @@ Public Class UserSearchTests
     ' Two fixed customers (one in 京都 with two members) and one prospect in 京都; opens 顧客検索 from the menu.
     Private Sub Start(ByVal body As Action(Of GofukuSystem.frmSelect, GofukuSystem.frmUserSearch))
         DbReset()
-        NpgsqlConnection.ClearAllPools()  ' the reset ends the pooled connections of the earlier test
         Sql("INSERT INTO T_Company(Name) VALUES ('テスト呉服店')")
         Sql("INSERT INTO T_User(UserCode, Address1) VALUES ('0751111111', '京都市左京区'), ('0662222222', '大阪市北区')")
         Sql("INSERT INTO T_UserMenber(UserCode, UserMenberIndex, UserName) VALUES ('0751111111', 0, '京田 花子'), ('0751111111', 1, '京田 一郎'), ('0662222222', 0, '大川 梅')")

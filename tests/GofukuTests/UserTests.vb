@@ -3,7 +3,6 @@ Public Class UserTests
     ' Starts the menu, opens 顧客名簿登録 (code "" from the menu button, else the list entry point) and runs body on the form.
     Private Sub WithUserForm(ByVal strCode As String, ByVal body As Action(Of GofukuSystem.frmUser))
         DbReset()
-        NpgsqlConnection.ClearAllPools()    ' the reset ended the pooled connections of the previous test
         Sql("INSERT INTO T_Company(Name, StartDate, EndDate) VALUES ('テスト呉服店', '2025-04-01', '2026-03-31')")
         WriteEnviron()
         ResetDialogs()
