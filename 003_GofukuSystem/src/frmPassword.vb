@@ -1,13 +1,14 @@
 ''' <summary>
 ''' パスワード入力ダイアログ。Tag が見出し(起動パスワード/環境設定)。
-''' 結果は呼び出し元の Tag に「1 TAB 入力値」(OK)か「0 TAB 」(キャンセル)で返す。
+''' 結果は呼び出し元の Tag に「1 TAB 入力値」で返す。OK 以外(キャンセル、閉じる)で閉じたときは
+''' 空のパスワード「1 TAB 」(誤りとして扱われる)を返す。
 ''' </summary>
 Public Class frmPassword
 
     Private Sub frmPassword_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible Then
             Me.Text = fncStringConvert(Me.Tag)
-            Me.Owner.Tag = "0" & vbTab
+            Me.Owner.Tag = "1" & vbTab
             txtPassword.Text = ""
             txtPassword.Focus()
         End If

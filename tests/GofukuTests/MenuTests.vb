@@ -134,4 +134,30 @@ Public Class MenuTests
            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub StartUpPasswordLeftWithoutOKGivesTheGuestSession()
+        DbReset()
+        Sql("INSERT INTO T_Company(Name) VALUES ('テスト呉服店')")
+        WriteEnviron(30, "shop123")
+        ResetDialogs()
+        ' キャンセル at the start-up prompt: guest; 環境設定 → キャンセル goes back to the menu
+        OnDialog(Sub(f) DirectCast(f, GofukuSystem.frmPassword).cmdCancel.PerformClick())
+        OnDialog(Sub(f) DirectCast(f, GofukuSystem.frmPassword).cmdCancel.PerformClick())
+        WithMenu(Sub(menu)
+                     Assert.True(GofukuSystem.basUtility.blnGuest)
+                     menu.cmdEnviron.PerformClick()
+                     Assert.True(menu.Visible)
+                     Assert.False(menu.cmdStockSlipEntry.Enabled)
+                     Pump()
+                 End Sub)
+        ' the right password: the full menu
+        OnDialog(Sub(f)
+                     Dim password As GofukuSystem.frmPassword = f
+                     password.txtPassword.Text = "shop123"
+                     password.cmdOK.PerformClick()
+                 End Sub)
+        WithMenu(Sub(menu) Assert.False(GofukuSystem.basUtility.blnGuest))
+        Assert.Empty(Messages)
+    End Sub
+
 End Class
