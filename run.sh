@@ -3,13 +3,16 @@
 #   ./run.sh GofukuSystem | GofukuUpdate | GofukuDataCheck
 # Settings live in $XDG_CONFIG_HOME/GofukuSystem (default ~/.config/GofukuSystem), the
 # %APPDATA%\GofukuSystem folder of the Windows installation, which this creates as the
-# installer would. GofukuUpdate runs from run/update/download (GofukuUpdate.exe, its SQL steps
+# installer would, with the placeholder ErrorImage.png. GofukuUpdate runs from run/update/download (GofukuUpdate.exe, its SQL steps
 # and the new GofukuSystem.exe) in run/update/work, which holds a stand-in installation under
 # "C:\Program Files\呉服屋システム" laid out for Mono's path mapping (see README).
 set -euo pipefail
 ROOT=$(cd "$(dirname "$0")" && pwd)
 export MONO_IOMAP=all
-mkdir -p "${XDG_CONFIG_HOME:-$HOME/.config}/GofukuSystem"
+CFG="${XDG_CONFIG_HOME:-$HOME/.config}/GofukuSystem"
+mkdir -p "$CFG"
+# the picture shown for a file that isn't an image (顧客名簿登録 → 写真 → サムネイル表示)
+[ -e "$CFG/ErrorImage.png" ] || cp "$ROOT/003_GofukuSystem/src/ErrorImage.png" "$CFG/"
 BIN=bin/Debug/net48
 case "${1:-}" in
 GofukuSystem)

@@ -123,6 +123,9 @@ Public Class frmUserPicture
             ' The 100x80 size matches the createThumbnail call below and is set before any image
             ' is added in this pass.
             ilThumbnailList.ImageSize = New Size(100, 80)
+            ' The list copies each image as it is added only once its handle exists (on Windows the
+            ' ListView creates it); Mono creates it here, so the thumbnails can be disposed below.
+            Dim hThumbnailList As IntPtr = ilThumbnailList.Handle
             ' Counts only files that are not hidden, so item k always uses image k. Being a Short,
             ' it holds at most 32767.
             Dim s As Short = 0
@@ -130,11 +133,12 @@ Public Class frmUserPicture
             For Each ChildFile As System.IO.FileInfo In NewDir.GetFiles
                 If subIsHiddenAttributes(FolderPath + "\" + ChildFile.Name) = False Then
                     Try
-                        objImage = Image.FromFile(FolderPath + "\" + ChildFile.Name)
+                        objImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(FolderPath + "\" + ChildFile.Name)))
                     Catch ex As Exception
-                        ' A file that Image.FromFile can't load, such as a non-image, gets the
-                        ' error picture instead, so the index stays in step.
-                        objImage = Image.FromFile(strApplicationDataFolder + "\ErrorImage.png")
+                        ' A file that can't be loaded as an image, such as a non-image, gets the
+                        ' error picture instead, so the index stays in step. The bytes are read
+                        ' through IO.File, whose paths Mono maps (Image.FromFile's are not).
+                        objImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strApplicationDataFolder + "\ErrorImage.png")))
                     End Try
                     objCanvas1 = createThumbnail(objImage, 100, 80)
                     ilThumbnailList.Images.Add(objCanvas1)
@@ -145,8 +149,7 @@ Public Class frmUserPicture
                     ' Add the ListViewItem to the ListView
                     lvFile.Items.Add(NewItem)
 
-                    ' Image.FromFile keeps the file locked until disposed. Disposing here lets the
-                    ' file be moved, renamed or deleted while it is listed.
+                    ' The images are not kept once the thumbnail is drawn.
                     objImage.Dispose()
                     objCanvas1.Dispose()
                     s += 1

@@ -95,4 +95,34 @@ Public Class UserTests
         Assert.Equal(" 165.0", Scalar("SELECT substr(GageSize, 1, 6) FROM T_UserMenber WHERE UserCode = '0311112222'"))
     End Sub
 
+    <Fact>
+    Public Sub PictureThumbnailsShowPhotosAndThePlaceholder()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "gofuku-pictures-" & Guid.NewGuid.ToString("N")) & "/"
+        Directory.CreateDirectory(folder & "0311112222")
+        For Each name As String In {"a.png", "b.png"}
+            Using photo As New Bitmap(40, 30)
+                photo.Save(folder & "0311112222/" & name, Imaging.ImageFormat.Png)
+            End Using
+        Next
+        File.WriteAllText(folder & "0311112222/memo.txt", "memo")
+        WithUserForm("0311112222", Sub(frm)
+                                       GofukuSystem.basUtility.usrEnviron(2).strValue = folder
+                                       File.Copy(Path.Combine(RepoRoot, "003_GofukuSystem/src/ErrorImage.png"), Path.Combine(AppDataFolder, "ErrorImage.png"), True)
+                                       OnDialog(Sub(f)
+                                                    Dim picture = DirectCast(f, GofukuSystem.frmUserPicture)
+                                                    picture.tvFolders.SelectedNode = picture.tvFolders.Nodes(0)
+                                                    picture.chkDetail.Checked = True
+                                                    Assert.Equal(3, picture.lvFile.Items.Count)
+                                                    Assert.Equal(3, picture.ilThumbnailList.Images.Count)
+                                                    picture.chkDetail.Checked = False
+                                                    Assert.Equal(3, picture.lvFile.Items.Count)
+                                                    picture.Close()
+                                                End Sub)
+                                       frm.cmpPicture.PerformClick()
+                                       OnDialog(Sub(f) f.DialogResult = DialogResult.OK)
+                                       frm.Close()
+                                   End Sub)
+        Assert.Empty(Messages)
+    End Sub
+
 End Class
