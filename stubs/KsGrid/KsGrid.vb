@@ -92,25 +92,43 @@ Namespace EvrenexSolutions.KsGrid
     End Class
 
     Namespace Infrastructure
-        ''' <summary>The current cell (-1 when none), how focusing works, and the live in-cell editors.</summary>
+        ''' <summary>
+        ''' The current cell (-1 when none) as it was when the grid handed this out, how focusing works (kept by
+        ''' the grid), and the live in-cell editors.
+        ''' </summary>
         Public Class Focusing
             Private ReadOnly mGrid As KsGrid
-            Public Property FocusingMethod As FocusingMethods = FocusingMethods.Standard
-            Public Property EnterEditableMethod As EnterEditableMethods = EnterEditableMethods.AnyProperty
-            ' Direction of the Tab key (Shift+Tab goes back).
-            Public Property MovingDirectionOfFocus As MovingDirectionFocus = MovingDirectionFocus.Right
+            Public ReadOnly Property Row As Integer
+            Public ReadOnly Property Col As Integer
             Public Sub New(grid As KsGrid)
                 mGrid = grid
+                Row = grid.mRow
+                Col = grid.mCol
             End Sub
-            Public ReadOnly Property Row As Integer
+            Public Property FocusingMethod As FocusingMethods
                 Get
-                    Return mGrid.mRow
+                    Return mGrid.mFocusingMethod
                 End Get
+                Set(value As FocusingMethods)
+                    mGrid.mFocusingMethod = value
+                End Set
             End Property
-            Public ReadOnly Property Col As Integer
+            Public Property EnterEditableMethod As EnterEditableMethods
                 Get
-                    Return mGrid.mCol
+                    Return mGrid.mEnterEditableMethod
                 End Get
+                Set(value As EnterEditableMethods)
+                    mGrid.mEnterEditableMethod = value
+                End Set
+            End Property
+            ' Direction of the Tab key (Shift+Tab goes back).
+            Public Property MovingDirectionOfFocus As MovingDirectionFocus
+                Get
+                    Return mGrid.mMovingDirectionOfFocus
+                End Get
+                Set(value As MovingDirectionFocus)
+                    mGrid.mMovingDirectionOfFocus = value
+                End Set
             End Property
             Public ReadOnly Property EditerTextBox As TextBox
                 Get
@@ -465,7 +483,12 @@ Namespace EvrenexSolutions.KsGrid
 
         Public ReadOnly Property DefaultCell As KsDefaultCellObj
         Public ReadOnly Property Values As KsValues
+        ' A new snapshot at each read: a caller keeping it across other calls keeps the cell it read.
         Public ReadOnly Property Focusing As Infrastructure.Focusing
+            Get
+                Return NewFocusing()
+            End Get
+        End Property
         Public ReadOnly Property User As New KsUser
         Public ReadOnly Property Grid As New KsGridLines
         Public ReadOnly Property Mouse As KsMouse
@@ -478,6 +501,9 @@ Namespace EvrenexSolutions.KsGrid
         Private mFixedRows, mFixedCols, mTopRow, mLeftCol As Integer
         Friend mRow As Integer = -1
         Friend mCol As Integer = -1
+        Friend mFocusingMethod As FocusingMethods = FocusingMethods.Standard
+        Friend mEnterEditableMethod As EnterEditableMethods = EnterEditableMethods.AnyProperty
+        Friend mMovingDirectionOfFocus As MovingDirectionFocus = MovingDirectionFocus.Right
         Friend ReadOnly mText As New TextBox With {.BorderStyle = BorderStyle.None, .Visible = False, .TabStop = False}
         Friend ReadOnly mCombo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Visible = False, .TabStop = False}
         Friend ReadOnly mCheck As New CheckBox
@@ -498,7 +524,6 @@ Namespace EvrenexSolutions.KsGrid
             DefaultCell = New KsDefaultCellObj(Me)
             Values = New KsValues(Me)
             Mouse = New KsMouse(Me)
-            Focusing = NewFocusing()
             Controls.AddRange(New Control() {mSink, mText, mCombo, mVScroll, mHScroll})
             AddHandler mSink.KeyPress, AddressOf Sink_KeyPress
             AddHandler mSink.KeyDown, Sub(s, e) If e.KeyCode = Keys.F2 Then BeginEdit("", False)

@@ -164,10 +164,14 @@ Public Class SlipLedgerTests
                      f.ValidateChildren()
                      TypeCell(f.ksgList, 1, 1, "2024/05/10")
                      TypeCell(f.ksgList, 5, 1, "27500")
+                     ' a second month column beside one with a purchase date
+                     TypeCell(f.ksgList, 1, 2, "2024/06/20")
+                     TypeCell(f.ksgList, 5, 2, "96000")
+                     TypeCell(f.ksgList, 6, 2, "9600")
                      CloseAndSave(f)
                  End Sub)
         Assert.Empty(Messages)
-        Assert.Equal("0 1 2024-05-10 27500 2024-06-10 27500", Scalar("SELECT concat_ws(' ', Class, Code, StockDate, StockPrice, BankPayDate, BankPayPrice) FROM T_PayControl"))
+        Assert.Equal("0 1 1 2024-05-10 27500 2024-06-10 27500 | 0 1 2 2024-06-20 96000 2024-07-10 105600", Scalar("SELECT string_agg(concat_ws(' ', Class, Code, SerialNo, StockDate, StockPrice, BankPayDate, BankPayPrice), ' | ' ORDER BY SerialNo) FROM T_PayControl"))
     End Sub
 
 End Class
