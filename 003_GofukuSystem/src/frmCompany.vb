@@ -263,9 +263,9 @@ Public Class frmCompany
 
         End If
 
-        ' Every result except Retry, including a cancelled dialog or a rolled-back update, is
-        ' returned as OK, so only Retry keeps the form open.
-        subDataSave = IIf(dtResult = DialogResult.Retry, DialogResult.Retry, DialogResult.OK)
+        ' キャンセル (Cancel) is returned as Retry, which keeps the form open; every other result,
+        ' including a rolled-back update, is returned as OK.
+        subDataSave = IIf(dtResult = DialogResult.Retry OrElse dtResult = DialogResult.Cancel, DialogResult.Retry, DialogResult.OK)
     End Function
 
     Private Sub frm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

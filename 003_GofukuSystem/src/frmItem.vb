@@ -273,9 +273,9 @@ Public Class frmItem
             Cursor = Cursors.Default
         End If
 
-        ' Ignore, Cancel and any other result except Retry are reported as OK, so callers go on
-        ' with their action.
-        Return IIf(intResult = DialogResult.Retry, DialogResult.Retry, DialogResult.OK)
+        ' キャンセル (Cancel) is reported as Retry, so callers stay; Ignore and any other result are
+        ' reported as OK, so callers go on with their action.
+        Return IIf(intResult = DialogResult.Retry OrElse intResult = DialogResult.Cancel, DialogResult.Retry, DialogResult.OK)
 
     End Function
 #End Region

@@ -98,7 +98,7 @@ Public Class frmMaster
             Array.Sort(shtSortCode)
 
             'クロスチェック
-            For j = 1 To .Rows - 1
+            For j = 1 To shtSortCode.Length
                 'コードの重複をチェック
                 If shtSortCode(j - 1) <> 0 And shtCode = shtSortCode(j - 1) Then
                     strMessage = "コードに重複があります"
@@ -170,9 +170,9 @@ Public Class frmMaster
             End If
             Cursor = Cursors.Default
         End If
-        ' Every result except Retry becomes OK, so Cancel and Ignore let the form close without
-        ' saving.
-        Return CType(IIf(subDataSave = Windows.Forms.DialogResult.Retry, Windows.Forms.DialogResult.Retry, Windows.Forms.DialogResult.OK), System.Windows.Forms.DialogResult)
+        ' Cancel becomes Retry, which keeps the form open; every other result becomes OK, so
+        ' Ignore lets the form close without saving.
+        Return CType(IIf(subDataSave = Windows.Forms.DialogResult.Retry OrElse subDataSave = Windows.Forms.DialogResult.Cancel, Windows.Forms.DialogResult.Retry, Windows.Forms.DialogResult.OK), System.Windows.Forms.DialogResult)
     End Function
     Private Sub cmdDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Dim strSQL As String
@@ -215,7 +215,7 @@ Public Class frmMaster
 
         clsCtl.basControlEnabel(Me, False)
         usrKsGridFluge.blnMouseDownEvent = True
-        Call clsList.KsGridLineDeleteCommand(ksgList, Me.Tag, 1)
+        If clsList.KsGridLineDeleteCommand(ksgList, Me.Tag, 1) Then blnDataChanged = True
         clsCtl.basControlEnabel(Me, True)
 
     End Sub
@@ -223,7 +223,7 @@ Public Class frmMaster
 
         clsCtl.basControlEnabel(Me, False)
         usrKsGridFluge.blnMouseDownEvent = True
-        Call clsList.KsGridLineInstertCommand(ksgList, Me.Text, 1)
+        If clsList.KsGridLineInstertCommand(ksgList, Me.Text, 1) Then blnDataChanged = True
         clsCtl.basControlEnabel(Me, True)
 
     End Sub

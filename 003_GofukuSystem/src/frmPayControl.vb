@@ -488,14 +488,14 @@ Public Class frmPayControl
             Ans = frmFlm.ShowDialog(Me)
         End Using
         Select Case Ans
-            Case DialogResult.Retry
+            ' キャンセル: Retry tells the caller to stay and keep editing.
+            Case DialogResult.Cancel
                 Return DialogResult.Retry
-            ' Abort discards the edits without writing them and leaves the change flag as it is.
-            Case DialogResult.Abort
+            ' 保存しない discards the edits without writing them and leaves the change flag as it is.
+            Case DialogResult.Ignore
                 Return DialogResult.OK
             Case Else
-                ' Retry tells the caller to stay, either because the user chose to keep editing or
-                ' because saving failed.
+                ' Retry tells the caller to stay, because saving failed.
                 If subUpdateMaster() = False Then
                     blnDataChanged = False
                     Return DialogResult.OK

@@ -248,15 +248,15 @@ Public Class frmSalesFree
         ' コードチェック ------------------------------------
         'SearchKsGrid()を使用するにあたり、引数分の配列を宣言
         Dim arrSearch(19) As Short
-        ' The array has 20 elements and the grid has 15 data rows, so the unused tail stays 0 and
-        ' is ignored by the duplicate check.
+        ' The array has 20 elements and the grid has 15 data rows, so the unused tail stays 0,
+        ' sorts to the front and is ignored by the duplicate check, which runs over all 20.
         For i = 1 To ksgList.Rows - 1
             arrSearch(i - 1) = Convert.ToInt16(basUtility.fncNumericConvert(ksgList.Cell(i, 1).Value)) 'コードの取得
         Next
 
         ' 入力した一覧の中でのコードの重複チェック
         Array.Sort(arrSearch)
-        For i = 1 To ksgList.Rows - 1
+        For i = 1 To arrSearch.Length
             If Not arrSearch(i - 1) = 0 And shtCount2 = arrSearch(i - 1) Then
                 strMessage = "回数に重複があります"
             Else
@@ -337,13 +337,13 @@ Public Class frmSalesFree
     End Function
 
     ''' <summary>
-    ''' Returns Retry only when the update failed and was rolled back. Every other result becomes
-    ''' OK, including Abort and a declined confirmation, so callers go ahead without saving.
+    ''' Returns Retry when the update failed and was rolled back, or on キャンセル. Every other result
+    ''' becomes OK, including Abort and 保存しない, so callers go ahead without saving.
     ''' </summary>
     Private Function subDataSave() As DialogResult
         '*****************************************************************************
         ' 機　能：画面データの保存
-        '返り値：Retry - 保存に失敗
+        '返り値：Retry - 保存に失敗、またはキャンセル
         '機能説明：
         '引き数：
         '備　考：
@@ -384,7 +384,7 @@ Public Class frmSalesFree
 
         End If
 
-        Return IIf(intReply = DialogResult.Retry, DialogResult.Retry, DialogResult.OK)
+        Return IIf(intReply = DialogResult.Retry OrElse intReply = DialogResult.Cancel, DialogResult.Retry, DialogResult.OK)
 
     End Function
 
@@ -398,7 +398,7 @@ Public Class frmSalesFree
         '*****************************************************************************
 
         If subDataSave() = DialogResult.Retry Then
-            ' Closing is cancelled after a rolled-back save so the edits stay on screen.
+            ' Closing is cancelled after a rolled-back save or キャンセル so the edits stay on screen.
             e.Cancel = True
         End If
 
@@ -743,7 +743,7 @@ Public Class frmSalesFree
 
         usrKsGridFluge.blnMouseDownEvent = True
 
-        Call clsList.KsGridLineDeleteCommand(ksgList, "ローン料率", 1)
+        If clsList.KsGridLineDeleteCommand(ksgList, "ローン料率", 1) Then blnDataChanged = True
 
         'すべてのコントロールをEnable
         Call clsCtl.basControlEnabel(Me, True)
@@ -764,7 +764,7 @@ Public Class frmSalesFree
 
         usrKsGridFluge.blnMouseDownEvent = True
 
-        Call clsList.KsGridLineInstertCommand(ksgList, "ローン料率", 1)
+        If clsList.KsGridLineInstertCommand(ksgList, "ローン料率", 1) Then blnDataChanged = True
 
         'すべてのコントロールをEnable
         Call clsCtl.basControlEnabel(Me, True)

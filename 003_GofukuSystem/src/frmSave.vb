@@ -1,5 +1,5 @@
 ''' <summary>
-''' 保存確認ダイアログ。Tag は「確認できなかった項目名 TAB 保存可否(True/False) TAB False」。
+''' 保存確認ダイアログ。Tag は「確認できなかった項目名、または理由の文 TAB 保存可否(True/False) TAB False」。
 ''' 保存=OK、保存しないで閉じる=Ignore、キャンセル(画面に戻る)=Cancel を返す。
 ''' </summary>
 Public Class frmSave
@@ -10,7 +10,8 @@ Public Class frmSave
         ' 保存できるのは確認がすべて通った時だけ
         cmdSave.Enabled = (strTags(1) = "True")
         If strTags(0).Length Then
-            lblMessage.Text = strTags(0) & "の入力が正しくありません。" & vbCrLf & "このままでは保存できません。"
+            ' 項目名(「会社名」など)には「の入力が正しくありません」を付け、文(「…ません」「…です」など)はそのまま出す
+            lblMessage.Text = strTags(0) & If(strTags(0) Like "*[んす。]", "", "の入力が正しくありません。") & vbCrLf & "このままでは保存できません。"
         Else
             lblMessage.Text = "変更されたデータを保存しますか？"
         End If

@@ -141,8 +141,7 @@ Public Class frmSlipClass
     Private Function subDataSave() As System.Windows.Forms.DialogResult
         subDataSave = subDataSaveCheck()
 
-        ' Only OK saves; any other answer from the save dialog skips the database work and still
-        ' lets the form close.
+        ' Only OK saves; any other answer from the save dialog skips the database work.
         If subDataSave = Windows.Forms.DialogResult.OK Then
 
             Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -177,9 +176,9 @@ Public Class frmSlipClass
             Me.Cursor = Windows.Forms.Cursors.Default
         End If
 
-        ' Every result except Retry becomes OK, so FormClosing cancels the close only on a failed
-        ' save.
-        Return IIf(subDataSave = Windows.Forms.DialogResult.Retry, _
+        ' A failed save and キャンセル (Cancel) become Retry, on which FormClosing cancels the close;
+        ' every other result becomes OK.
+        Return IIf(subDataSave = Windows.Forms.DialogResult.Retry OrElse subDataSave = Windows.Forms.DialogResult.Cancel, _
                    Windows.Forms.DialogResult.Retry, Windows.Forms.DialogResult.OK)
     End Function
 

@@ -110,15 +110,15 @@ Public Class frmTaxCalender
             End If
             Me.Cursor = Cursors.Default
         End If
-        ' Every result except Retry becomes OK, including Ignore for an unchanged screen, so only
-        ' a failed save keeps the form open.
-        subDataSave = IIf(subDataSave = DialogResult.Retry, DialogResult.Retry, DialogResult.OK)
+        ' A failed save and キャンセル (Cancel) become Retry, which keeps the form open; every other
+        ' result becomes OK, including Ignore for an unchanged screen.
+        subDataSave = IIf(subDataSave = DialogResult.Retry OrElse subDataSave = DialogResult.Cancel, DialogResult.Retry, DialogResult.OK)
 
     End Function
 
     Private Sub frm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Retry means the transaction was rolled back, so closing is cancelled and the user keeps
-        ' the entered data.
+        ' Retry means the transaction was rolled back or the user chose キャンセル, so closing is
+        ' cancelled and the user keeps the entered data.
         If subDataSave() = DialogResult.Retry Then
             e.Cancel = True
         End If
@@ -262,14 +262,14 @@ Public Class frmTaxCalender
     Private Sub cmdDeleteLine_Click(sender As Object, e As EventArgs) Handles cmdDeleteLine.Click
         Call clsCtl.basControlEnabel(Me, False)
         usrKsGridFluge.blnMouseDownEvent = True
-        Call clsList.KsGridLineDeleteCommand(ksgList, Me.Tag, 1)
+        If clsList.KsGridLineDeleteCommand(ksgList, Me.Tag, 1) Then blnDataChanged = True
         Call clsCtl.basControlEnabel(Me, True)
     End Sub
 
     Private Sub cmdLineInsert_Click(sender As Object, e As EventArgs) Handles cmdLineInsert.Click
         Call clsCtl.basControlEnabel(Me, False)
         usrKsGridFluge.blnMouseDownEvent = True
-        Call clsList.KsGridLineInstertCommand(ksgList, Me.Text, 1)
+        If clsList.KsGridLineInstertCommand(ksgList, Me.Text, 1) Then blnDataChanged = True
         Call clsCtl.basControlEnabel(Me, True)
     End Sub
 

@@ -270,4 +270,63 @@ Public Class MasterTests
         Assert.Empty(Messages)
     End Sub
 
+    <Fact>
+    Public Sub CodeMaster_SavePromptCancelStays_DontSaveWritesNothing_LineDeleteAloneSaved()
+        Dim refusal As String = "", stayed As Boolean
+        WithMenu(Sub(menu)
+                     ' (the schema holds departments 1-6) the same code twice (the largest codes): キャンセル goes back, 保存しない closes unsaved
+                     OnForm(Sub(f)
+                                Dim m = CType(f, GofukuSystem.frmMaster)
+                                GridType(m.ksgList, 7, 1, "9")
+                                GridType(m.ksgList, 8, 1, "9")
+                                m.Close()
+                                stayed = m.Visible
+                                m.Close()
+                            End Sub)
+                     OnDialog(Sub(f)
+                                  refusal = CType(f, GofukuSystem.frmSave).lblMessage.Text
+                                  f.DialogResult = DialogResult.Cancel
+                              End Sub)
+                     AnswerSave(DialogResult.Ignore)
+                     menu.cmdDepartment.PerformClick()
+                     Pump(300)
+                     ' 行削 of the first row, and nothing else: the prompt comes and 保存 writes it
+                     OnForm(Sub(f)
+                                Dim m = CType(f, GofukuSystem.frmMaster)
+                                m.ksgList.SetFocus(1, 1, True)
+                                m.cmdDeleteLine.PerformClick()
+                                m.Close()
+                            End Sub)
+                     AnswerSave(DialogResult.OK)
+                     menu.cmdDepartment.PerformClick()
+                 End Sub)
+        Assert.True(stayed)
+        Assert.Equal("コードに重複があります" & vbCrLf & "このままでは保存できません。", refusal)
+        Assert.Equal("402,403,404,405,406", Scalar("SELECT string_agg(MasterCode::text, ',' ORDER BY MasterCode) FROM T_Master WHERE MasterCode / 100 = 4"))
+        Assert.Equal({"行を削除します。よろしいですか"}, Messages)
+    End Sub
+
+    <Fact>
+    Public Sub LoanRates_SameCountTwiceRefused()
+        Dim refusal As String = "", canSave As Boolean = True
+        WithMenu(Sub(menu)
+                     OnForm(Sub(f)
+                                Dim r = CType(f, GofukuSystem.frmSalesFree)
+                                r.txtName.inpExValue = "TestLoan"
+                                GridType(r.ksgList, 1, 1, "12")
+                                GridType(r.ksgList, 2, 1, "12")
+                                r.Close()
+                            End Sub)
+                     OnDialog(Sub(f)
+                                  refusal = CType(f, GofukuSystem.frmSave).lblMessage.Text
+                                  canSave = CType(f, GofukuSystem.frmSave).cmdSave.Enabled
+                                  f.DialogResult = DialogResult.Ignore
+                              End Sub)
+                     menu.cmdSalesFreeEntry.PerformClick()
+                 End Sub)
+        Assert.StartsWith("回数に重複があります" & vbCrLf, refusal)
+        Assert.False(canSave)
+        Assert.Equal(0L, Scalar("SELECT count(*) FROM T_SalesFree"))
+    End Sub
+
 End Class

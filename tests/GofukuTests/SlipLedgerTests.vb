@@ -174,4 +174,25 @@ Public Class SlipLedgerTests
         Assert.Equal("0 1 1 2024-05-10 27500 2024-06-10 27500 | 0 1 2 2024-06-20 96000 2024-07-10 105600", Scalar("SELECT string_agg(concat_ws(' ', Class, Code, SerialNo, StockDate, StockPrice, BankPayDate, BankPayPrice), ' | ' ORDER BY SerialNo) FROM T_PayControl"))
     End Sub
 
+    <Fact>
+    Public Sub PayControlSavePromptCancelStaysAndDontSaveWritesNothing()
+        Dim stayed As Boolean
+        WithMenu(Sub(menu)
+                     menu.cmdPayControl.PerformClick()
+                     Dim f = Opened(Of GofukuSystem.frmPayControl)()
+                     f.txtCode.inpExValue = "1"
+                     f.txtCode.inpExTextChange = True
+                     f.ValidateChildren()
+                     TypeCell(f.ksgList, 1, 1, "2024/05/10")
+                     TypeCell(f.ksgList, 5, 1, "27500")
+                     OnDialog(Sub(d) d.DialogResult = DialogResult.Cancel)
+                     f.Close()
+                     stayed = Not f.IsDisposed
+                     OnDialog(Sub(d) d.DialogResult = DialogResult.Ignore)
+                     f.Close()
+                 End Sub)
+        Assert.True(stayed)
+        Assert.Equal(0L, Scalar("SELECT count(*) FROM T_PayControl"))
+    End Sub
+
 End Class
