@@ -34,6 +34,15 @@ Partial Class frmCrjitSimulation
         Me.cboBoonasMonth1 = New System.Windows.Forms.ComboBox()
         Me.cboBoonasMonth2 = New System.Windows.Forms.ComboBox()
         Me.cmdCalc = New System.Windows.Forms.Button()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.txtSalesFreeCode = New InputEx.InputEx()
+        Me.lblSalesFreeName = New System.Windows.Forms.Label()
+        Me.cboSkip = New System.Windows.Forms.ComboBox()
+        Me.lblFee = New System.Windows.Forms.Label()
+        Me.lblTotal = New System.Windows.Forms.Label()
         Me.grdList = New System.Windows.Forms.DataGridView()
         CType(Me.grdList, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -92,6 +101,50 @@ Partial Class frmCrjitSimulation
         Me.Label5.TabIndex = 24
         Me.Label5.Text = "支払総額"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label6
+        '
+        Me.Label6.BackColor = System.Drawing.Color.Blue
+        Me.Label6.ForeColor = System.Drawing.Color.White
+        Me.Label6.Location = New System.Drawing.Point(12, 157)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(110, 23)
+        Me.Label6.TabIndex = 25
+        Me.Label6.Text = "ローン料率"
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label7
+        '
+        Me.Label7.BackColor = System.Drawing.Color.Blue
+        Me.Label7.ForeColor = System.Drawing.Color.White
+        Me.Label7.Location = New System.Drawing.Point(12, 186)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(110, 23)
+        Me.Label7.TabIndex = 26
+        Me.Label7.Text = "Skip"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label8
+        '
+        Me.Label8.BackColor = System.Drawing.Color.Blue
+        Me.Label8.ForeColor = System.Drawing.Color.White
+        Me.Label8.Location = New System.Drawing.Point(12, 215)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(110, 23)
+        Me.Label8.TabIndex = 27
+        Me.Label8.Text = "手数料"
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label9
+        '
+        Me.Label9.BackColor = System.Drawing.Color.Blue
+        Me.Label9.ForeColor = System.Drawing.Color.White
+        Me.Label9.Location = New System.Drawing.Point(12, 244)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(110, 23)
+        Me.Label9.TabIndex = 28
+        Me.Label9.Text = "手数料込総額"
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'txtStartDate
         '
@@ -176,6 +229,63 @@ Partial Class frmCrjitSimulation
         Me.txtPayTotal.TabIndex = 5
         Me.txtPayTotal.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
+        'txtSalesFreeCode
+        '
+        Me.txtSalesFreeCode.inpExButtonColor = System.Drawing.Color.Fuchsia
+        Me.txtSalesFreeCode.inpExButtonName = "cmdSalesFreeList"
+        Me.txtSalesFreeCode.inpExButtonSize = 10
+        Me.txtSalesFreeCode.inpExCharacterCasing = InputEx.InputEx.eCharacterCast.なし
+        Me.txtSalesFreeCode.inpExImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.txtSalesFreeCode.inpExInvalidCharacter = New Char(-1) {}
+        Me.txtSalesFreeCode.inpExLength = New Decimal(New Integer() {2, 0, 0, 0})
+        Me.txtSalesFreeCode.inpExMinusNumberColor = System.Drawing.Color.Empty
+        Me.txtSalesFreeCode.inpExMode = InputEx.InputEx.eInputMode.Number
+        Me.txtSalesFreeCode.inpExReadOnly = False
+        Me.txtSalesFreeCode.inpExSelectText = InputEx.InputEx.eSign.All
+        Me.txtSalesFreeCode.inpExTextChange = False
+        Me.txtSalesFreeCode.inpExValue = ""
+        Me.txtSalesFreeCode.Location = New System.Drawing.Point(122, 157)
+        Me.txtSalesFreeCode.Name = "txtSalesFreeCode"
+        Me.txtSalesFreeCode.Size = New System.Drawing.Size(60, 23)
+        Me.txtSalesFreeCode.TabIndex = 6
+        '
+        'lblSalesFreeName
+        '
+        Me.lblSalesFreeName.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblSalesFreeName.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblSalesFreeName.Location = New System.Drawing.Point(188, 157)
+        Me.lblSalesFreeName.Name = "lblSalesFreeName"
+        Me.lblSalesFreeName.Size = New System.Drawing.Size(208, 23)
+        Me.lblSalesFreeName.TabIndex = 29
+        Me.lblSalesFreeName.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'cboSkip
+        '
+        Me.cboSkip.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboSkip.Items.AddRange(New Object() {"Skip0", "Skip1", "Skip2", "Skip3", "Skip4", "Skip5", "Skip6"})
+        Me.cboSkip.Location = New System.Drawing.Point(122, 186)
+        Me.cboSkip.Name = "cboSkip"
+        Me.cboSkip.Size = New System.Drawing.Size(80, 23)
+        Me.cboSkip.TabIndex = 7
+        '
+        'lblFee
+        '
+        Me.lblFee.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblFee.Location = New System.Drawing.Point(122, 215)
+        Me.lblFee.Name = "lblFee"
+        Me.lblFee.Size = New System.Drawing.Size(100, 23)
+        Me.lblFee.TabIndex = 30
+        Me.lblFee.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'lblTotal
+        '
+        Me.lblTotal.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblTotal.Location = New System.Drawing.Point(122, 244)
+        Me.lblTotal.Name = "lblTotal"
+        Me.lblTotal.Size = New System.Drawing.Size(100, 23)
+        Me.lblTotal.TabIndex = 31
+        Me.lblTotal.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
         'cboBoonasMonth1
         '
         Me.cboBoonasMonth1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -194,10 +304,10 @@ Partial Class frmCrjitSimulation
         '
         'cmdCalc
         '
-        Me.cmdCalc.Location = New System.Drawing.Point(300, 124)
+        Me.cmdCalc.Location = New System.Drawing.Point(300, 240)
         Me.cmdCalc.Name = "cmdCalc"
         Me.cmdCalc.Size = New System.Drawing.Size(96, 29)
-        Me.cmdCalc.TabIndex = 6
+        Me.cmdCalc.TabIndex = 8
         Me.cmdCalc.Text = "計算"
         Me.cmdCalc.UseVisualStyleBackColor = True
         '
@@ -209,19 +319,19 @@ Partial Class frmCrjitSimulation
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.grdList.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.grdList.Location = New System.Drawing.Point(12, 162)
+        Me.grdList.Location = New System.Drawing.Point(12, 278)
         Me.grdList.Name = "grdList"
         Me.grdList.ReadOnly = True
         Me.grdList.RowHeadersVisible = False
         Me.grdList.RowTemplate.Height = 21
         Me.grdList.Size = New System.Drawing.Size(384, 330)
-        Me.grdList.TabIndex = 7
+        Me.grdList.TabIndex = 9
         '
         'frmCrjitSimulation
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(408, 504)
+        Me.ClientSize = New System.Drawing.Size(408, 620)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label3)
@@ -233,6 +343,15 @@ Partial Class frmCrjitSimulation
         Me.Controls.Add(Me.txtPayTotal)
         Me.Controls.Add(Me.cboBoonasMonth1)
         Me.Controls.Add(Me.cboBoonasMonth2)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.txtSalesFreeCode)
+        Me.Controls.Add(Me.lblSalesFreeName)
+        Me.Controls.Add(Me.cboSkip)
+        Me.Controls.Add(Me.lblFee)
+        Me.Controls.Add(Me.lblTotal)
         Me.Controls.Add(Me.cmdCalc)
         Me.Controls.Add(Me.grdList)
         Me.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
@@ -258,5 +377,14 @@ Partial Class frmCrjitSimulation
     Friend WithEvents cboBoonasMonth1 As System.Windows.Forms.ComboBox
     Friend WithEvents cboBoonasMonth2 As System.Windows.Forms.ComboBox
     Friend WithEvents cmdCalc As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtSalesFreeCode As InputEx.InputEx
+    Friend WithEvents lblSalesFreeName As System.Windows.Forms.Label
+    Friend WithEvents cboSkip As System.Windows.Forms.ComboBox
+    Friend WithEvents lblFee As System.Windows.Forms.Label
+    Friend WithEvents lblTotal As System.Windows.Forms.Label
     Friend WithEvents grdList As System.Windows.Forms.DataGridView
 End Class

@@ -217,7 +217,7 @@ Public Class frmPlanItem
         usrGrid.Add(3, "商品名", "ItemName", "String", 50, "", 4, 16)
         usrGrid.Add(4, "単位", "ItemUnit", "String", 4, "", 4, 4, 1, False, clsDataView.Alignment.Left, strUnit)
         usrGrid.Add(5, "数量", "ItemCount", "Int32", 5, "#,###", 3, 4, 0, False, clsDataView.Alignment.Right)
-        usrGrid.Add(6, "原価", "ItemCost", "Int32", 10, "#,###", 3, 8, 0, False, clsDataView.Alignment.Right)
+        usrGrid.Add(6, "単価", "ItemCost", "Int32", 10, "#,###", 3, 8, 0, False, clsDataView.Alignment.Right)
         usrGrid.Add(7, "売価", "ItemPrice", "Int32", 10, "#,###", 3, 8, 0, False, clsDataView.Alignment.Right)
         usrGrid.Add(8, "課税", "TaxClass", "String", 2, "", 3, 4, 1, False, clsDataView.Alignment.Left, fncTaxInputModeStringGet(0) & "|" & fncTaxInputModeStringGet(1))
         usrGrid.Add(9, "仕入先", "SupplierCode", "Int32", 4, "####", 3, 5)

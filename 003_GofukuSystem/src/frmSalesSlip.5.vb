@@ -43,7 +43,7 @@ Partial Public Class frmSalesSlip
         usrGrid(0).Add(5, "商品名", "ItemName", "String", 30, "", 4, 20, 0, False, 16)
         usrGrid(0).Add(6, "単位", "ItemUnit", "String", 4, "", 3, 4, 1, False, 16, strUnitList)
         usrGrid(0).Add(8, "数量", "ItemCount", "Int32", 6, "#,##0", 3, 4, 0, False, 64)
-        usrGrid(0).Add(9, "原価", "ItemCost", "Int32", 10, "#,##0", 3, 8, 0, False, 64)
+        usrGrid(0).Add(9, "単価", "ItemCost", "Int32", 10, "#,##0", 3, 8, 0, False, 64)
         usrGrid(0).Add(10, "金額", "ItemPrice", "Int32", 10, "#,##0", 3, 8, 0, False, 64)
         usrGrid(0).Add(11, "課税", "TaxClass", "String", 2, "", 3, 4, 1, False, 32, "外税|内税")
         usrGrid(1).Add(0, "部門", "SectionName", "String", 5, "", 3, 6, 1, False, 16, strSectionList)

@@ -183,7 +183,7 @@ Public Class frmStockedSlip
         usrGrid.Add(3, "商品名", "ItemName", "String", 50, "", 4, 13)
         usrGrid.Add(4, "単位", "ItemUnit", "String", 4, "", 4, 4)
         usrGrid.Add(5, "数量", "ItemCount", "Int32", 6, "#,###", 3, 5, 0, False, 64)
-        usrGrid.Add(6, "原価", "ItemCost", "Int32", 9, "##,###,###", 3, 7, 0, False, 64)
+        usrGrid.Add(6, "単価", "ItemCost", "Int32", 9, "##,###,###", 3, 7, 0, False, 64)
         usrGrid.Add(7, "売価", "SalesPrice", "Int32", 9, "##,###,###", 3, 7, 0, False, 64)
         usrGrid.Add(8, "摘要1", "ItemComment1", "String", 50, "", 4, 10)
         usrGrid.Add(9, "摘要2", "ItemComment2", "String", 50, "", 4, 10)

@@ -143,4 +143,26 @@ Public Class StockRentalTests
         Assert.Empty(Messages)
     End Sub
 
+    <Fact>
+    Public Sub LoanFeeTableAddsItsPercentForTheCountAndRefusesACountItLacks()
+        Reset()
+        Sql("INSERT INTO T_SalesFree(SalesFreeCode, SalesFreeName, SalesFreeCount, SalesFreePercent1, SalesFreePercent2) VALUES ('112', 'TestLoan', 12, 5.5, 6), ('124', 'TestLoan', 24, 10.2, 11)")
+        Dim fees As New List(Of String)
+        FromMenu(Function(m) m.cmdCrjitSimulation, Function() GofukuSystem.My.MyProject.Forms.frmCrjitSimulation,
+                 Sub(sim)
+                     sim.txtStartDate.inpExValue = "2025/04/01"
+                     sim.txtCounter.inpExValue = "12"
+                     sim.txtPayTotal.inpExValue = "100000"
+                     sim.txtSalesFreeCode.inpExValue = "1"
+                     fees.Add(sim.lblSalesFreeName.Text)
+                     sim.cmdCalc.PerformClick()
+                     fees.Add(sim.lblFee.Text & " " & sim.lblTotal.Text & " " & sim.grdList.Rows.Cast(Of DataGridViewRow).Sum(Function(r) CLng(r.Cells("PayPrice").Value)))
+                     sim.txtCounter.inpExValue = "18"
+                     sim.cmdCalc.PerformClick()
+                     fees.Add(sim.grdList.Rows.Count.ToString)
+                 End Sub)
+        Assert.Equal({"TestLoan", "5,500 105,500 105500", "0"}, fees)
+        Assert.Equal({"ローン料率に18回の料率がありません"}, Messages)
+    End Sub
+
 End Class
