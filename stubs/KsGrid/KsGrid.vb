@@ -746,7 +746,7 @@ Namespace EvrenexSolutions.KsGrid
         ' Opens the text or combo editor on the focused cell. strText replaces the text when blnReplace (a typed key).
         Private Function BeginEdit(strText As String, blnReplace As Boolean) As Boolean
             If mEditor IsNot Nothing Then Return True
-            If mRow < 0 OrElse Focusing.FocusingMethod = FocusingMethods.ListView Then Return False
+            If mRow < 0 OrElse mFocusingMethod = FocusingMethods.ListView Then Return False
             Dim objCell = mCells(mRow, mCol)
             Select Case objCell.mCellType
                 Case CellTypes.Text
@@ -797,7 +797,7 @@ Namespace EvrenexSolutions.KsGrid
         End Sub
 
         Private Sub Toggle()
-            If mRow < 0 OrElse mCells(mRow, mCol).mCellType <> CellTypes.CheckBox OrElse Focusing.FocusingMethod = FocusingMethods.ListView Then Return
+            If mRow < 0 OrElse mCells(mRow, mCol).mCellType <> CellTypes.CheckBox OrElse mFocusingMethod = FocusingMethods.ListView Then Return
             mCheck.Checked = Not mCheck.Checked
         End Sub
 
@@ -830,13 +830,13 @@ Namespace EvrenexSolutions.KsGrid
                     Case Keys.Enter
                         If mRow < 0 Then
                             MoveFirst()
-                        ElseIf mEditor Is Nothing AndAlso Focusing.EnterEditableMethod = EnterEditableMethods.EnterOnly AndAlso BeginEdit("", False) Then
+                        ElseIf mEditor Is Nothing AndAlso mEnterEditableMethod = EnterEditableMethods.EnterOnly AndAlso BeginEdit("", False) Then
                         ElseIf Not Advance(User.MoveFocusWhenEnterKey, blnBack) AndAlso mEditor IsNot Nothing Then
                             MoveTo(mRow, mCol, True)
                         End If
                         Return True
                     Case Keys.Tab
-                        If mRow >= 0 AndAlso Advance(Focusing.MovingDirectionOfFocus, blnBack) Then Return True
+                        If mRow >= 0 AndAlso Advance(mMovingDirectionOfFocus, blnBack) Then Return True
                     Case Keys.Up
                         MoveBy(-1, 0, False)
                         Return True
@@ -1086,7 +1086,7 @@ Namespace EvrenexSolutions.KsGrid
                 If r + k < Rows Then rc.Height += Extent(True, r + k)
             Next
             Dim blnFixed = r < mFixedRows OrElse c < mFixedCols
-            Dim blnListView = Focusing.FocusingMethod = FocusingMethods.ListView
+            Dim blnListView = mFocusingMethod = FocusingMethods.ListView
             Dim back = objCell.mBackColor, fore = objCell.mForeColor
             If back.IsEmpty Then back = If(blnFixed AndAlso Grid.FixedLineBackColorAutoSet, SystemColors.Control, SystemColors.Window)
             If fore.IsEmpty Then fore = SystemColors.WindowText
