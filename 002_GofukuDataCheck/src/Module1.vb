@@ -34,7 +34,7 @@ Module Module1
 
         If fncStringConvert(varValue) = "" Then
             Return ""
-        ElseIf CType(varValue, Date) < CType("1800/01/01", Date) Then
+        ElseIf IsDate(varValue) AndAlso CType(varValue, Date) < CType("1800/01/01", Date) Then
             Return ""
 		Else
 			Return ""
@@ -55,7 +55,7 @@ Module Module1
 		End If
 
         shtItr = CType(strTemp.IndexOf(Chr(0)), Short)
-        If shtItr > 0 Then
+        If shtItr >= 0 Then
             Return Trim(strTemp.Substring(0, shtItr))
         Else
             Return strTemp
@@ -71,7 +71,7 @@ Module Module1
             Return DateAdd("d", -1, DateAdd("m", 1, dteTarget))   '当月の末日
         Else
             dteTarget = DateAdd("d", -shtDemandDay, DateAdd("m", 1, dteInputDate))
-            Return DateValue(dteTarget.ToString("yyyy/MM/") & shtDemandDay)
+            Return DateValue(dteTarget.ToString("yyyy/MM/") & Math.Min(shtDemandDay, Date.DaysInMonth(dteTarget.Year, dteTarget.Month)))
         End If
     End Function
     '小数点以下の値に対して
@@ -347,12 +347,12 @@ Module Module1
         Dim curMoney As Decimal
 
         If shtTaxMode <> 0 Then     '内税計算
-            curMoney = CType(lngMoney - (lngMoney / (1 + sngTaxPercen)), Decimal)
+            curMoney = lngMoney - (lngMoney / (1 + CDec(sngTaxPercen)))
             Select Case shtRoundMode
                 Case 1  '切り捨て
                     lngUsedTax = Fix(curMoney)
                 Case 2  '切り上げ
-                    lngUsedTax = Fix(curMoney + IIf(curMoney < 0, -0.9, 0.9))
+                    lngUsedTax = fncRoundValue(curMoney, 2)
                 Case 0  '四捨五入
                     lngUsedTax = Fix(curMoney + IIf(curMoney < 0, -0.5, 0.5))
             End Select
@@ -397,6 +397,7 @@ Module Module1
         'StreamReaderはShift-JISを使う
         Dim sr As New System.IO.StreamReader(strSQLFileName, enc)
 
+        Try
         Do While sr.Peek() >= 0
             strRead = Trim(sr.ReadLine())
             ';で終わる行を文の終わりとする指定なら、その行までを空行と同じに実行する
@@ -417,7 +418,9 @@ Module Module1
             End If
         Loop
 
-        sr.Close()
+        Finally
+            sr.Close()
+        End Try
 
         If blnErr = False AndAlso strEx.Length > 0 Then
             blnErr = pglExcute(pgCn, strEx)
