@@ -229,6 +229,8 @@ Public Class frmUpdate
             ' whole.
             If blnExcute Then
                 pglRollbackTransaction(Cnn)
+                MessageBox.Show("更新に失敗しました。", "更新", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             Else
                 pglCommitTransaction(Cnn)
             End If
