@@ -280,12 +280,16 @@ Module basPrint
             .SetDataSource(cryTag.npgDataSet)
         End With
 
-        ' Any error raised while setting the printer, paper size, orientation or feed is ignored,
-        ' and the next assignment still runs. A value that matches no case shows a message and
-        ' leaves the report's own setting in place.
+        ' An error raised while setting the printer shows a message. Any error raised while setting
+        ' the paper size, orientation or feed is ignored, and the next assignment still runs. A
+        ' value that matches no case shows a message and leaves the report's own setting in place.
         On Error Resume Next
         With cryRpt.PrintOptions
             .PrinterName = usrPrintEnviron(cryTag.shtReportEnviron).strPrinterName
+            If Err.Number <> 0 Then
+                MessageBox.Show("印刷先プリンタが見つかりません", "印刷設定エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Err.Clear()
+            End If
             ' A freshly created file holds empty strings, so all three messages below appear until
             ' the slot has been saved with real values.
             Select Case usrPrintEnviron(cryTag.shtReportEnviron).strBasePaperSize
