@@ -295,7 +295,7 @@ Module basUtility
                 ' "\0" 以降が存在した時は切り捨てる
                 ' "\0" 以降にゴミが入っていることがまれに発生する為
                 shtStringLength = CShort(strAnswer.IndexOf(ControlChars.NullChar))
-                If shtStringLength > 0 Then
+                If shtStringLength >= 0 Then
                     Return Trim(strAnswer.Substring(0, shtStringLength))
                 Else
                     Return strAnswer
@@ -329,8 +329,8 @@ Module basUtility
             dteDemandDate = DateAdd("d", -1, DateAdd("m", 1, dteDate))
         Else
             dteDate = DateAdd("d", -shtDemandDay, DateAdd("m", 1, dteInputDate))
-            dteDemandDate = DateValue(dteDate.ToString("yyyy/MM/") _
-                 & shtDemandDay)
+            dteDemandDate = New Date(dteDate.Year, dteDate.Month, _
+                 Math.Min(CInt(shtDemandDay), Date.DaysInMonth(dteDate.Year, dteDate.Month)))
         End If
 
         Return dteDemandDate
@@ -362,7 +362,7 @@ Module basUtility
                 If Int(alhaValue) = alhaValue Then
                     lngResult = Sign(dblRoundVal) * Int(alhaValue)
                 Else
-                    lngResult = Sign(dblRoundVal) * Int(alhaValue) + 1
+                    lngResult = Sign(dblRoundVal) * (Int(alhaValue) + 1)
                 End If
         End Select
 
@@ -1284,6 +1284,9 @@ Module basUtility
                             "CursorOpen:" & pgEx.BaseMessage, _
                             MessageBoxButtons.OK, _
                             MessageBoxIcon.Hand)
+            If Not npgDataSet.Tables.Contains(strTableName) Then
+                npgDataSet.Tables.Add(strTableName)
+            End If
         End Try
     End Sub
 
@@ -1422,8 +1425,11 @@ Module basUtility
                 Return fncDatabaseString(objValue)                        'VarChar
             Case "DateTime"
                 Return fncDatabaseDate(1, objValue)                       'TimeStamp
-            Case "Int32", "Int64", "Double", "Decimal"
+            Case "Int16", "Int32", "Int64", "Single", "Double", "Decimal"
                 Return fncNumericConvert(objValue)
+            Case "Boolean"
+                If IsDBNull(objValue) OrElse IsNothing(objValue) Then Return "Null"
+                Return IIf(CBool(objValue), "True", "False")
             Case Else
                 MessageBox.Show(strDataType)
         End Select
@@ -2056,12 +2062,12 @@ Module basUtility
         Dim decMoney As Decimal
 
         If shtTaxMode Then
-            decMoney = lngMoney - (lngMoney / (1 + sngTaxPercen))
+            decMoney = lngMoney - (lngMoney / (1 + CDec(sngTaxPercen)))
             Select Case shtRoundMode
                 Case 1
                     fncUsedTax = CLng(Fix(decMoney))
                 Case 2
-                    fncUsedTax = Fix(decMoney + IIf(decMoney < 0, -0.9, 0.9))
+                    fncUsedTax = fncRoundValue(decMoney, 2)
                 Case 0
                     fncUsedTax = Fix(decMoney + IIf(decMoney < 0, -0.5, 0.5))
             End Select
@@ -2126,7 +2132,7 @@ Module basUtility
                         If strColumnName.ToLower = strPrimaryKeyField.ToLower Then
                             strInsert(1) = strInsert(1) & strAppendKeyValue
                         Else
-                            strInsert(1) = strInsert(1) & .Rows(shtTableRowsIndex).Item(shtColumn).ToString
+                            strInsert(1) = strInsert(1) & IIf(IsDBNull(.Rows(shtTableRowsIndex).Item(shtColumn)), "Null", .Rows(shtTableRowsIndex).Item(shtColumn).ToString)
                         End If
                 End Select
             Next shtColumn
