@@ -30,8 +30,8 @@ Public Class clsControlEnabel
 					' controls inside group boxes too.
 					Call basControlEnabel(objControl, blnEnabled)
 					
-                ElseIf TypeOf objControl Is System.Windows.Forms.Button OrElse _
-                        TypeOf objControl Is System.Windows.Forms.ToolStrip Then
+                ElseIf (TypeOf objControl Is System.Windows.Forms.Button OrElse _
+                        TypeOf objControl Is System.Windows.Forms.ToolStrip) AndAlso objControl.Enabled Then
                     objCount = 0
                     If ctl IsNot Nothing Then
                         objCount = ctl.Length
