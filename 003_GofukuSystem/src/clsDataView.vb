@@ -282,8 +282,8 @@ Public Class clsDataView
             'ソート
             If usrGridColumns.strSortCaption.Length Then
                 ' strSortCaption only switches sorting on. The column is picked by shtSortIndex,
-                ' plus one when blnRecordSelecter is set.
-                grdcol = .Columns(usrGridColumns.shtSortIndex + IIf(blnRecordSelecter, 1, 0))
+                ' since the row header is not a column of this grid.
+                grdcol = .Columns(usrGridColumns.shtSortIndex)
                 ' Only the exact text "ASC" sorts ascending. Anything else, including an empty
                 ' string, sorts descending.
                 If usrGridColumns.strSortClass = "ASC" Then
@@ -568,7 +568,7 @@ Public Class clsDataView
             ' present.
             .FixedCols = usrGridColumns.shtBlockColumn + shtFixedCol
             If blnListView Then
-                For i = 1 To RowsCount - 1
+                For i = 1 To RowsCount
                     ' Odd rows are white and even rows are lemon chiffon.
                     If i Mod 2 Then
                         .Row(i).BackColor = Color.White
@@ -921,7 +921,7 @@ Public Class clsDataView
                 .Row(j).ForeColor = Color.White
                 .Row(j).CellType = CellTypes.Label
 
-                For i = 1 To RowsCount - 1
+                For i = 1 To RowsCount
                     If i Mod 2 Then
                         ' Line j of record i sits at row i * shtRowses + j. Odd records are white
                         ' and even ones lemon chiffon.
