@@ -45,7 +45,7 @@ Public Class frmBackup
         hstTable = New Hashtable()
         If Directory.Exists(lblFilePath.Text) = False Then Return "フォルダーが存在しません"
 
-        strSQL = "select TableName from pg_tables where tablename like 't_%' order by tablename;"
+        strSQL = "select TableName from pg_tables where tablename like 't!_%' escape '!' order by tablename;"
 
         Using ds As New DataSet
             Using da As New NpgsqlDataAdapter
@@ -198,6 +198,7 @@ Public Class frmBackup
 
         Dim strErrMsg As String
 
+        Try
         With lblStatus
             .Visible = True
             .Text = ""
@@ -212,6 +213,7 @@ Public Class frmBackup
             strErrMsg = subRestore(cn)
         End If
 
+        Finally
         cn.Close()
         cn.Dispose()
 
@@ -220,6 +222,7 @@ Public Class frmBackup
         cmdSelect.Enabled = True
 
         Me.Cursor = Cursors.Default
+        End Try
 
         ' An empty message means success.
         If strErrMsg.Length <> 0 Then
