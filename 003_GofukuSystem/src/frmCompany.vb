@@ -182,8 +182,9 @@ Public Class frmCompany
 
             Cursor.Current = Cursors.WaitCursor
 
-            ' The shared company record is updated before the database write, so after a rollback
-            ' it still holds the edited values.
+            ' The shared company record is updated before the database write; a copy of the
+            ' previous values is kept so that a rollback can restore them.
+            Dim usrCompanyBackup As usrCompanyTag = usrCompany
             usrCompany.strName = basUtility.fncStringConvert(txtName.inpExValue)
             usrCompany.strAddress1 = basUtility.fncStringConvert(txtAddress1.inpExValue)
             usrCompany.strAddress2 = basUtility.fncStringConvert(txtAddress2.inpExValue)
@@ -228,6 +229,7 @@ Public Class frmCompany
             ' written either.
             If basUtility.pglExcute(Cnn, strSql) = True Then
                 basUtility.pglRollbackTransaction(Cnn)
+                usrCompany = usrCompanyBackup
             Else
                 basUtility.pglCommitTransaction(Cnn)
 
@@ -277,6 +279,7 @@ Public Class frmCompany
         Dim strControl As String = Me.ActiveControl.ProductName
         Select Case e.KeyCode
             Case Keys.Enter
+                e.Handled = False
                 If strControl <> "KsGrid" Then
                     If strControl = "NewInput" Then
 
@@ -292,7 +295,6 @@ Public Class frmCompany
                         End If
                     End If
                 End If
-                e.Handled = False
         End Select
     End Sub
     '***************************************************************************************************
