@@ -459,6 +459,7 @@ Public Class frmLedger
     Private Sub grdFilter_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdFilter.CurrentCellChanged
         Dim strFilter As String, strArg As String
         Dim shtIndex As Short
+        Dim blnFilterError As Boolean = False
         With grdFilter
             If .CurrentCell Is Nothing Then Exit Sub
             .EndEdit()
@@ -468,11 +469,11 @@ Public Class frmLedger
                     strArg = basUtility.fncStringConvert(grdFilter.Item(shtIndex, 0).Value)
                     If strArg.Length Then
                         strArg = clsList.subBuildFilterExpression(shtIndex, strArg, usrGrid)
-                        If strArg.Length < 1 Then Exit For
+                        If strArg.Length < 1 Then blnFilterError = True : Exit For
                         strFilter &= IIf(strFilter.Length, " AND ", "") & strArg
                     End If
                 Next
-                If strFilter.Length Then
+                If Not blnFilterError Then
                     Call subGridDataSourceSet(strFilter)
                 Else
                     MessageBox.Show("検索文字に誤りがあります", "フィルター検索", MessageBoxButtons.OK, MessageBoxIcon.Error)
