@@ -90,7 +90,7 @@ Public Class frmLedgerPrint
         strProcess = strWork(0)
 
         'タイトルを修正
-        Me.Text = Me.Tag & "印刷"
+        Me.Text = strProcess & "印刷"
 
         '画面上の情報を設定
         strDefaultCode = strWork(1)
