@@ -257,6 +257,7 @@ Public Class frmList
                 If blnDataChage Then
                     Dim strFilter As String
                     Dim strWhere As String = ""
+                    Dim blnFilterError As Boolean = False
                     Dim shtCol As Short
                     For shtCol = 0 To grdFilter.Columns.Count - 1
                         'フィルターセル作る
@@ -266,6 +267,7 @@ Public Class frmList
                             strFilter = clsList.subBuildFilterExpression(shtCol, strFilter, usrGrid)
 
                             If strFilter.Length < 1 Then  '条件句作れなければ中断
+                                blnFilterError = True
                                 Exit For
                             Else
                                 strWhere &= IIf(strWhere.Length, " AND ", "") & strFilter
@@ -274,7 +276,7 @@ Public Class frmList
                     Next
 
                     'grid source set
-                    If strWhere.Length Then
+                    If blnFilterError = False Then
                         subGridDataSourceSet(strWhere)
                     Else
                         MessageBox.Show("検索文字に誤りがあります", "フィルター検索", MessageBoxButtons.OK, MessageBoxIcon.Error)
