@@ -71,6 +71,7 @@ Public Class frmPayControlPrint
             Case Keys.NumPad0 To Keys.Divide
             Case Keys.OemSemicolon To Keys.ProcessKey
             Case Keys.Enter
+                e.Handled = False
                 If ProductName <> "KsGrid" Then
                     If ProductName <> "NewInput" Then
                         If Me.ActiveControl.Name <> "" Then
@@ -81,7 +82,6 @@ Public Class frmPayControlPrint
                         End If
                     End If
                 End If
-                e.Handled = False
             Case Else
         End Select
 
