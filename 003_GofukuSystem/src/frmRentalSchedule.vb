@@ -26,7 +26,7 @@ Public Class frmRentalSchedule
             _DayList(0) = txtStartDate.inpExValue
             _DayList(1) = txtEndDate.inpExValue
 
-            Dim _Diff As Short = DateDiff(DateInterval.Day, _DayList(0), _DayList(1))
+            Dim _Diff As Long = DateDiff(DateInterval.Day, _DayList(0), _DayList(1))
 
             If _Diff < 0 Then
                 _DayList(1) = txtStartDate.inpExValue
