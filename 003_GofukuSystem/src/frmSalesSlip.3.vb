@@ -211,8 +211,8 @@ Partial Public Class frmSalesSlip
 
             Try
                 daList = New NpgsqlDataAdapter
-                ' An unknown slip code leaves the result empty, and reading the first row then
-                ' throws. The Finally block still disposes the adapter and the data set.
+                ' An unknown slip code leaves the result empty; the cursor is then reset and True
+                ' is returned. The Finally block still disposes the adapter and the data set.
                 pglCursorOpen(Cnn _
                                 , strSelectSQL _
                                 , cntLockTable _
@@ -222,6 +222,10 @@ Partial Public Class frmSalesSlip
                 '------------------------------------------------------------------------------------------------------------------------
                 'ヘッダ情報セット処理
                 '------------------------------------------------------------------------------------------------------------------------
+                If dsList.Tables(0).Rows.Count = 0 Then
+                    Cursor = Cursors.Default
+                    Return True
+                End If
                 drList = dsList.Tables(0).Rows(0)
                 '------------------------------------------------------------------------------------------------------------------------
                 '主キー値と税率を設定する
