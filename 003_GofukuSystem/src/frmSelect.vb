@@ -198,10 +198,11 @@ Public Class frmSelect
         End If
 
         ' Order matters here. Child screens close and sizes are saved before the session logs out.
-        ' Logout goes through Cnn, so Cnn is closed only after it.
+        ' Logout goes through Cnn, so Cnn is closed only after it; a start that could not open Cnn
+        ' has no session to log out.
         basChildFormClose(Me)
         basFormSizeWrite()
-        fncSystemLockControl(Cnn, "Logout")
+        If Cnn.State = ConnectionState.Open Then fncSystemLockControl(Cnn, "Logout")
         Cnn.Close()
         Me.Dispose()
     End Sub
@@ -259,6 +260,7 @@ Public Class frmSelect
             MessageBox.Show("データベースに接続できません。", "接続エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
             cmdEnviron_Click(sender, e)
             Me.Close()
+            Exit Sub
         End If
 
         Dim strErrorMessage As String
