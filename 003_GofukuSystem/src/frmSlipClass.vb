@@ -228,8 +228,9 @@ Public Class frmSlipClass
                     ''//KSGrid とテキストボックスの内容を変更してEnterキーを押されたときに、内容を更新をする
                     SelectNextControl(ActiveControl, True, True, True, True)
                     e.Handled = True
+                Else
+                    e.Handled = False
                 End If
-                e.Handled = False
         End Select
     End Sub
 
@@ -246,7 +247,7 @@ Public Class frmSlipClass
     ''' KsGridオプション用関数群
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub ksgList_MouseDown(ByVal sender As Object, ByVal e As EvrenexSolutions.KsGrid.CellMouseEventArgs) Handles ksgMoney.MouseDown, ksgMoney.MouseDown
+    Private Sub ksgList_MouseDown(ByVal sender As Object, ByVal e As EvrenexSolutions.KsGrid.CellMouseEventArgs) Handles ksgMoney.MouseDown, ksgPay.MouseDown
         '' ＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊
         '' ＊　機能：一覧の「列幅」を固定する
         ''//初回起動の場合列幅の修正を行う
