@@ -67,7 +67,7 @@ Public Class frmSplitSetup
         ' position.
         intJ = Array.IndexOf(usrFileSplit.strCaption, Me.cboSortField.Text)
 
-        If intJ < 0 Then
+        If intJ < 0 OrElse Me.cboSortField.Text.Length = 0 Then
             usrFileSplit.strSortCaption = ""
             usrFileSplit.strSortClass = ""
             usrFileSplit.shtSortIndex = -1
