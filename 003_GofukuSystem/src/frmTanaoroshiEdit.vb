@@ -20,6 +20,7 @@ Public Class frmTanaoroshiEdit
                     Keys.OemSemicolon To Keys.ProcessKey
             Case Keys.Enter
                 '2010/05/10　KsGridとInputExには共通処理をさせないよう修正-------------ここから↓2+----------------------------------------------------------
+                e.Handled = False
                 If strName = "KsGrid" Then
                 ElseIf strName = "NewInput" Then
                 ElseIf Me.ActiveControl.Name = "" Then
@@ -29,7 +30,6 @@ Public Class frmTanaoroshiEdit
                     Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                     e.Handled = True
                 End If
-                e.Handled = False
                 '2010/05/10　KsGridとInputExには共通処理をさせないよう修正-------------ここまで↑2+----------------------------------------------------------
         End Select
     End Sub
