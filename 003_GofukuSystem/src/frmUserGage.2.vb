@@ -145,7 +145,7 @@ Partial Public Class frmUserGage
                 txtGage = TryCast(gbo.Controls("txtGage" & intIndex * 20 + intGageIdx), TextBox)
 
                 If txtGage.Visible Then              '表示中である
-                    strPoint = strPoint & IIf(cboClass.Visible, cboClass.SelectedIndex.ToString, "0")
+                    strPoint = strPoint & IIf(cboClass.Visible AndAlso cboClass.SelectedIndex >= 0, cboClass.SelectedIndex.ToString, "0")
                     ' Sizes are right-aligned with spaces, so "12.5" is saved as "  12.5". Text
                     ' over six characters makes the pad count negative, and New String throws.
                     strSize = strSize & New String(" "c, 6 - txtGage.Text.Length) & txtGage.Text
@@ -202,6 +202,7 @@ Partial Public Class frmUserGage
             ' ProductName, handles Enter itself.
             Case Keys.Enter
 
+                e.Handled = False
                 If strName = "KsGrid" Then
                     'ksGridは何もしない
                 ElseIf strName = "NewInput" Then
@@ -213,7 +214,6 @@ Partial Public Class frmUserGage
                     SelectNextControl(Me.ActiveControl, True, True, True, True)
                     e.Handled = True
                 End If
-                e.Handled = False
 
         End Select
 
@@ -282,6 +282,7 @@ Partial Public Class frmUserGage
 
         Dim shtMode As Short            '0:印刷プレビュー 1:印刷
         Dim arysend(14) As Object
+        Dim strUserName As String = If(strProcessName = "固定客", usrUserMenber(shtUserIndex).strUserName, usrNewUserMenber(shtUserIndex).strUserName)
 
         shtMode = IIf(DirectCast(sender, ToolStripButton).Name = "cmdPrinter", 1, 0)
 
@@ -293,7 +294,7 @@ Partial Public Class frmUserGage
         With frmUserGagePrint
             ' Mode "1" makes frmUserGagePrint offer the screen copy, so index 4 can only come back
             ' when printing.
-            .Tag = basGofukuSystem.usrUserMenber(shtUserIndex).strUserName & vbTab & shtMode.ToString
+            .Tag = strUserName & vbTab & shtMode.ToString
             .ShowDialog(Me)
         End With
 
@@ -332,7 +333,7 @@ Partial Public Class frmUserGage
             My.Application.DoEvents()
 
             '伝票データ作成
-            blnError = fncUserGageSlipDataMake(objPrimaryKey, basGofukuSystem.usrUserMenber(shtUserIndex).strUserName, CShort(strStr(0)))
+            blnError = fncUserGageSlipDataMake(objPrimaryKey, strUserName, CShort(strStr(0)))
 
             '砂時計を戻す
             Me.Cursor = Cursors.Default
@@ -341,7 +342,7 @@ Partial Public Class frmUserGage
             If blnError Then
                 MessageBox.Show("仕立伝票のデータ作成に失敗しました。", "伝票印刷", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Else
-                arysend(0) = basGofukuSystem.usrUserMenber(shtUserIndex).strUserName
+                arysend(0) = strUserName
                 ' The flags follow the order frmUserGagePrint writes them: 1 is the family crest,
                 ' 2 is the notes.
                 arysend(1) = IIf(strStr(1) = "1", True, False)
