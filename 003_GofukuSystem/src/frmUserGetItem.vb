@@ -126,6 +126,7 @@ Public Class frmUserGetItem
             ' These keys fall through with no action.
             Case Keys.Back, Keys.Delete, Keys.Space, Keys.D0 To Keys.D9, Keys.A To Keys.Z, Keys.NumPad0 To Keys.Divide, Keys.OemSemicolon To Keys.ProcessKey
             Case Keys.Enter
+                e.Handled = False
                 'KsGrid内で最後に行き着いたときはカーソル移動をキャンセル
                 If strControlType = "KsGrid" Then
                 Else
@@ -137,7 +138,6 @@ Public Class frmUserGetItem
                         e.Handled = True
                     End If
                 End If
-                e.Handled = False
         End Select
 
     End Sub
