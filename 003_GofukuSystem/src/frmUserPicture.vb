@@ -68,7 +68,9 @@ Public Class frmUserPicture
         Dim graphic As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(canvas)
 
         '背景を白で塗りつぶす
-        graphic.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.White), 0, 0, w, h)
+        Using brush As New System.Drawing.SolidBrush(System.Drawing.Color.White)
+            graphic.FillRectangle(brush, 0, 0, w, h)
+        End Using
 
         ' 画像の縮小率を計算する
         Dim rw As Double = CDbl(w) / CDbl(image.Width)
@@ -221,6 +223,9 @@ Public Class frmUserPicture
     End Sub
     Private Sub chkDetail_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDetail.CheckedChanged
 
+        If tvFolders.SelectedNode Is Nothing Then
+            Exit Sub
+        End If
         Me.Cursor = Cursors.WaitCursor
         My.Application.DoEvents()
         ' Needs a selected node. The list is rebuilt in the new mode for that folder.
@@ -317,6 +322,13 @@ Public Class frmUserPicture
                 ' No drop is possible outside a node.
                 e.Effect = DragDropEffects.None
             End If
+        End If
+    End Sub
+
+    Private Sub tvFolders_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tvFolders.DragLeave
+        ' The hover may have moved the selection, so the list follows the selected folder.
+        If Not (tvFolders.SelectedNode Is Nothing) Then
+            subListFolderItems(tvFolders.SelectedNode.FullPath)
         End If
     End Sub
 
@@ -434,6 +446,7 @@ Public Class frmUserPicture
             tvFolders.Nodes.Clear()
             subShowRootNodes(strPicPath)
         Else
+            tvFolders.SelectedNode.Nodes.Clear()
             subAddSubNodes(tvFolders.SelectedNode)
 
         End If
@@ -484,12 +497,13 @@ Public Class frmUserPicture
         End If
 
         Dim strFolderPath As String = tvFolders.SelectedNode.FullPath
-        ' The last path part is replaced and the path rebuilt, dropping empty parts. For example,
+        ' The last path part is replaced and the path rebuilt, dropping empty parts but keeping a
+        ' leading "\\". For example,
         ' "C:\pic\123\old" with "new" becomes "C:\pic\123\new\".
         Dim d() As String = Split(strFolderPath, "\")
         d(d.Length - 1) = Me.Tag
 
-        Dim strNewName As String = ""
+        Dim strNewName As String = If(strFolderPath.StartsWith("\\"), "\\", "")
         Dim I As Short
         For I = 0 To d.Length - 1
             If d(I).Length <> 0 Then strNewName = strNewName & d(I) & "\"
@@ -508,6 +522,10 @@ Public Class frmUserPicture
 
     Private Sub cmdFileAppend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFileAppend.Click
 
+
+        If tvFolders.SelectedNode Is Nothing Then
+            Exit Sub
+        End If
 
         Dim objOpenFile As New OpenFileDialog()
 
