@@ -124,7 +124,7 @@ Partial Public Class frmUserSearch
                     ' giving the layout subFileRead splits back apart.
                     For intItemNo = 0 To 6 - 1
                         strWork = strWork & _
-                                  IIf(strWork.Length <> 0, Chr(Keys.Tab), "") & _
+                                  IIf(intItemNo <> 0, Chr(Keys.Tab), "") & _
                                   usrCondition(intLineNo).strSearchItem(intColumnNo, intItemNo)
                     Next
                     Select Case intColumnNo
@@ -305,6 +305,7 @@ Partial Public Class frmUserSearch
                  Keys.Oem1 To Keys.ProcessKey
                 'nop
             Case Keys.Enter
+                e.Handled = False
                 Select Case strWork
                     ' These controls are left to handle Enter themselves.
                     Case "KsGrid"
@@ -320,7 +321,6 @@ Partial Public Class frmUserSearch
                             e.Handled = True
                         End If
                 End Select
-                e.Handled = False
             Case Else
                 'nop
         End Select
