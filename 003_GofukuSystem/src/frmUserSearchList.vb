@@ -166,6 +166,7 @@ Public Class frmUserSearchList
         Dim shtCNT As Short
         Dim strFilterValue As String
         Dim strFilterString As String
+        Dim blnFilterError As Boolean = False
 
         If grdFilter.CurrentCell Is Nothing Then Exit Sub
 
@@ -180,6 +181,7 @@ Public Class frmUserSearchList
                 If strFilterValue.Length <> 0 Then
                     strFilterValue = clsList.subBuildFilterExpression(shtCNT, strFilterValue, usrGrid)
                     If strFilterValue.Length < 1 Then
+                        blnFilterError = True
                         Exit For
                     Else
                         strFilterString = strFilterString & IIf(strFilterString.Length <> 0, " AND ", "") & strFilterValue
@@ -187,7 +189,7 @@ Public Class frmUserSearchList
                 End If
             Next
 
-            If strFilterString.Length <> 0 Then
+            If Not blnFilterError Then
                 subGridDataSourceSet(strFilterString)
             Else
                 MessageBox.Show("検索文字に誤りがあります", "フィルター検索", MessageBoxButtons.OK, MessageBoxIcon.Hand)
@@ -287,6 +289,7 @@ Public Class frmUserSearchList
                     End Select
 
                     frmList.ShowDialog(Me)
+                    frmList.Dispose()
                     If Me.Tag.ToString.Length <> 0 Then
                         ' The double-click left the cell in edit mode; ending it first keeps the
                         ' editor's old text from overwriting the picked name.
@@ -437,7 +440,7 @@ Public Class frmUserSearchList
     End Sub
 
     Private Sub grdList_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdList.RowLeave
-        If e.RowIndex <> 0 Then
+        If e.RowIndex >= 0 Then
             subDatabaseUpdate()
         End If
     End Sub
