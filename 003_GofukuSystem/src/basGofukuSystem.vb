@@ -804,9 +804,9 @@ Module basGofukuSystem
             Return ("フォルダーが存在しません")
         End If
 
-        ' In LIKE, "_" matches any single character. This therefore lists every table whose name
-        ' starts with "t" and has at least two characters, in name order.
-        strSql = "select TableName from pg_tables where tablename like 't_%' order by tablename;"
+        ' Every table whose name starts with "t_", in name order: the same list that a restore
+        ' expects a file for.
+        strSql = "select TableName from pg_tables where tablename like 't!_%' escape '!' order by tablename;"
         Using dtsTable As New DataSet
             Using pgaTable As New NpgsqlDataAdapter
                 basUtility.pglCursorOpen(cn, strSql, "TableList", pgaTable, dtsTable)
