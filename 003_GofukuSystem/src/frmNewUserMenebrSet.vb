@@ -183,16 +183,17 @@ Public Class frmNewUserMenebrSet
         If blnDataChage Then
             Dim strFilter As String
             Dim strWhere As String = ""
+            Dim blnFilterError As Boolean = False
             For shtCol As Short = 0 To grdFilter.Columns.Count - 1
                 strFilter = fncStringConvert(grdFilter(shtCol, 0).Value)
                 If strFilter.Length Then
                     strFilter = clsList.subBuildFilterExpression(shtCol, strFilter, usrGrid)
-                    If strFilter.Length < 1 Then Exit For
+                    If strFilter.Length < 1 Then blnFilterError = True : Exit For
                     strWhere &= IIf(strWhere.Length, " AND ", "") & strFilter
                 End If
             Next
 
-            If strWhere.Length Then
+            If Not blnFilterError Then
                 strCondition = strWhere
                 subGridDataSourceSet()
             Else
