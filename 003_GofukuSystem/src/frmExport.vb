@@ -931,13 +931,13 @@ Public Class frmExport
                 blnDataChanged = True
 
             Case Keys.Enter
+                e.Handled = False
 
                 If strControlName <> "KsGrid" AndAlso strControlName <> "NewInput" _
                       AndAlso ActiveControl.Name <> "" Then
                     SelectNextControl(ActiveControl, True, True, True, True)
                     e.Handled = True
                 End If
-                e.Handled = False
 
         End Select
 

@@ -230,6 +230,7 @@ Public Class frmInport
                 blnDataChanged = True
 
             Case (Keys.Return)
+                e.Handled = False
                 If fncActive = "KsGrid" Then
 
                 ElseIf fncActive = "NewInput" Then
@@ -239,7 +240,6 @@ Public Class frmInport
                     Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                     e.Handled = True
                 End If
-                e.Handled = False
 
 
             Case Else

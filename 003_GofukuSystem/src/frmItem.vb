@@ -324,6 +324,7 @@ Public Class frmItem
             Select Case e.KeyCode
                 '       押されたキーはエンターキー
                 Case Keys.Enter
+                    e.Handled = False
                     Select Case strProductName
                         Case "KsGrid"
 
@@ -336,8 +337,6 @@ Public Class frmItem
                             End If
 
                     End Select
-
-                    e.Handled = False
 
             End Select
 

@@ -59,6 +59,7 @@ Public Class frmLedgerPrint
 
         Select Case e.KeyCode
             Case Keys.Enter
+                e.Handled = False
                 Select Case strProductName
                     Case "KsGrid", "NewInput"
 
@@ -68,7 +69,6 @@ Public Class frmLedgerPrint
                             e.Handled = True
                         End If
                 End Select
-                e.Handled = False
         End Select
 
 

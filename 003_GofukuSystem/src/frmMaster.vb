@@ -239,6 +239,7 @@ Public Class frmMaster
         objType = ActiveControl.ProductName
         Select Case e.KeyCode
             Case Keys.Enter
+                e.Handled = False
                 ' Enter moves to the next control except on the grid, NewInput controls and
                 ' unnamed controls.
                 If objType <> "KsGrid" Then
@@ -249,7 +250,6 @@ Public Class frmMaster
                         e.Handled = True
                     End If
                 End If
-                e.Handled = False
 
         End Select
     End Sub

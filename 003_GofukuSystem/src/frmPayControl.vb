@@ -701,6 +701,7 @@ Public Class frmPayControl
         Dim strCtl As String = Me.ActiveControl.ProductName        ' 現在のアクティブコントロール名取得
         Select Case e.KeyCode
             Case Keys.Enter      'エンターキー時，コントロール移動を行う．（KSGrid以外）
+                e.Handled = False
                 ' Ksgrid以外，かつコントロール名称が入力されている場合
                 If strCtl <> "KsGrid" Then
                     If strCtl = "NewInput" Then     ' NewInput,KSGContainerならば該当
@@ -712,7 +713,6 @@ Public Class frmPayControl
                         End If
                     End If
                 End If
-                e.Handled = False
         End Select
     End Sub
     Private Sub frm_FormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

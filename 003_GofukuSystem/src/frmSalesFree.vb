@@ -421,14 +421,13 @@ Public Class frmSalesFree
         Select Case e.KeyCode
 
             Case Keys.Enter
+                e.Handled = False
                 If strTemp <> "KsGrid" AndAlso strTemp <> "NewInput" Then
                     If Me.ActiveControl.Name <> "" Then
                         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                         e.Handled = True
                     End If
                 End If
-
-                e.Handled = False
 
         End Select
 

@@ -95,6 +95,7 @@ Partial Public Class frmSalesSlip
 
             Select Case e.KeyCode
                 Case Keys.Enter
+                    e.Handled = False
                     Select Case strProductName
                         Case "KsGrid"
 
@@ -107,8 +108,6 @@ Partial Public Class frmSalesSlip
                             End If
 
                     End Select
-
-                    e.Handled = False
 
             End Select
 

@@ -129,11 +129,11 @@ Public Class frmTaxCalender
         Select Case e.KeyCode
 
             Case Keys.Enter
+                e.Handled = False
                 If strControlName <> "KsGrid" AndAlso strControlName <> "NewInput" AndAlso Me.ActiveControl.Name <> "" Then
                     Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                     e.Handled = True
                 End If
-                e.Handled = False
 
         End Select
     End Sub
