@@ -194,10 +194,21 @@ Public Class ExportListTests
                                 Dim user = Application.OpenForms.OfType(Of GofukuSystem.frmUser).Single
                                 rows.Add(user.txtTEL.inpExValue)
                                 user.Close()
+                                ' the filter text deleted: every customer again
+                                list.grdFilter.Focus()
+                                list.grdFilter.CurrentCell = list.grdFilter(2, 0)
+                                list.grdFilter.BeginEdit(True)
+                                Pump()
+                                ProgramProcess.Xdo("windowfocus " & list.Handle.ToInt64)
+                                ProgramProcess.Xdo("key BackSpace")
+                                Pump()
+                                list.grdFilter.CurrentCell = list.grdFilter(1, 0)
+                                Pump()
+                                rows.Add(Shown(list))
                                 list.Close()
                             End Sub)
         Assert.Empty(Messages)
-        Assert.Equal({"新規客 北野桜 0753333333/固定客 山田花子 0311112222", "固定客 山田花子 0311112222", "0311112222"}, rows)
+        Assert.Equal({"新規客 北野桜 0753333333/固定客 山田花子 0311112222", "固定客 山田花子 0311112222", "0311112222", "新規客 北野桜 0753333333/固定客 山田花子 0311112222"}, rows)
     End Sub
 
     <Fact>

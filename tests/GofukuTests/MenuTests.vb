@@ -67,6 +67,30 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub NoDatabaseOffersTheSettingsAndCloses()
+        WriteEnviron(1, "/nonexistent")
+        ResetDialogs()
+        Dim password As String = Nothing
+        OnDialog(Sub(f)
+                     password = CStr(f.Tag)
+                     f.Close()
+                 End Sub)
+        Dim errors As New List(Of String)
+        Dim onError As New ThreadExceptionEventHandler(Sub(s, ev) errors.Add(ev.Exception.Message))
+        Ui(Sub()
+               AddHandler Application.ThreadException, onError
+               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
+               menu.Show()
+               Pump()
+               RemoveHandler Application.ThreadException, onError
+               Assert.False(menu.Visible)
+           End Sub)
+        Assert.Empty(errors)
+        Assert.Equal("環境設定", password)
+        Assert.Equal("データベースに接続できません。", Messages.Last)
+    End Sub
+
+    <Fact>
     Public Sub MenuButtonColourIsKeptForTheNextStart()
         DbReset()
         Sql("INSERT INTO T_Company(Name) VALUES ('テスト呉服店')")

@@ -77,6 +77,14 @@ Public Class SalesSlipTests
         Assert.Equal("120", Scalar("SELECT left(GetItem, 3) FROM T_UserMenber"))
     End Sub
 
+    ' Round-up tax on a tax-included price, with a fraction below one tenth and with a whole amount the Single rate
+    ' would leave a trace above; a negative amount rounded up away from zero; a billing day past the end of February.
+    <Fact>
+    Public Sub TaxRoundUpAndBillingDayRules()
+        Assert.Equal({101L, 80L, -101L}, {GofukuSystem.fncUsedTax(1, 2, 0.1F, 1101), GofukuSystem.fncUsedTax(1, 2, 0.08F, 1080), GofukuSystem.fncUsedTax(0, 2, 0.1F, -1001)})
+        Assert.Equal(#2/28/2025#, GofukuSystem.fncDemandDateMake(#2/28/2025#, 30))
+    End Sub
+
     <Fact>
     Public Sub DeleteRemovesSlipAndReversesCustomerTotals()
         Setup()
