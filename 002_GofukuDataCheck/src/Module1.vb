@@ -398,25 +398,25 @@ Module Module1
         Dim sr As New System.IO.StreamReader(strSQLFileName, enc)
 
         Try
-        Do While sr.Peek() >= 0
-            strRead = Trim(sr.ReadLine())
-            ';で終わる行を文の終わりとする指定なら、その行までを空行と同じに実行する
-            If blnSemicolon AndAlso strRead.EndsWith(";") AndAlso InStr(strRead, "/*", CompareMethod.Text) = 0 Then
-                strEx = strEx & strRead & vbCrLf
-                strRead = ""
-            End If
-            If strRead.Length <> 0 Then 'SQL発行
-                If InStr(strRead, "/*", CompareMethod.Text) = 0 Then
+            Do While sr.Peek() >= 0
+                strRead = Trim(sr.ReadLine())
+                ';で終わる行を文の終わりとする指定なら、その行までを空行と同じに実行する
+                If blnSemicolon AndAlso strRead.EndsWith(";") AndAlso InStr(strRead, "/*", CompareMethod.Text) = 0 Then
                     strEx = strEx & strRead & vbCrLf
+                    strRead = ""
                 End If
-            ElseIf strEx.Length <> 0 Then   '実行.
-                blnErr = pglExcute(pgCn, strEx)
-                If blnErr = True Then
-                    Exit Do
+                If strRead.Length <> 0 Then 'SQL発行
+                    If InStr(strRead, "/*", CompareMethod.Text) = 0 Then
+                        strEx = strEx & strRead & vbCrLf
+                    End If
+                ElseIf strEx.Length <> 0 Then   '実行.
+                    blnErr = pglExcute(pgCn, strEx)
+                    If blnErr = True Then
+                        Exit Do
+                    End If
+                    strEx = ""
                 End If
-                strEx = ""
-            End If
-        Loop
+            Loop
 
         Finally
             sr.Close()

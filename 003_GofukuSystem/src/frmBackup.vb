@@ -199,29 +199,29 @@ Public Class frmBackup
         Dim strErrMsg As String
 
         Try
-        With lblStatus
-            .Visible = True
-            .Text = ""
-        End With
+            With lblStatus
+                .Visible = True
+                .Text = ""
+            End With
 
-        cmdOK.Enabled = False
-        cmdSelect.Enabled = False
+            cmdOK.Enabled = False
+            cmdSelect.Enabled = False
 
-        If strProcessName = "Backup" Then
-            strErrMsg = subBackup(cn)
-        Else
-            strErrMsg = subRestore(cn)
-        End If
+            If strProcessName = "Backup" Then
+                strErrMsg = subBackup(cn)
+            Else
+                strErrMsg = subRestore(cn)
+            End If
 
         Finally
-        cn.Close()
-        cn.Dispose()
+            cn.Close()
+            cn.Dispose()
 
-        lblStatus.Visible = False
-        cmdOK.Enabled = True
-        cmdSelect.Enabled = True
+            lblStatus.Visible = False
+            cmdOK.Enabled = True
+            cmdSelect.Enabled = True
 
-        Me.Cursor = Cursors.Default
+            Me.Cursor = Cursors.Default
         End Try
 
         ' An empty message means success.
