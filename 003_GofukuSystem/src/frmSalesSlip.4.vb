@@ -427,10 +427,10 @@ Partial Public Class frmSalesSlip
                 .Cell(shtRow + 1, 1).Value = usrPlanItem.strSectionName(shtCount)
                 .Cell(shtRow + 1, 4).Value = usrPlanItem.shtSupplierCode(shtCount)
                 .Cell(shtRow + 1, 6).Value = usrPlanItem.strSupplierName(shtCount)
+                usrSlipTotal.shtDetailsTaxClass(CInt((shtRow / 2) - 1)) = usrPlanItem.shtTaxClass(shtCount)
+                usrSlipTotal.shtDetailsProcessClass(CInt((shtRow / 2) - 1)) = usrPlanItem.shtItemClass(shtCount)
+                usrSlipTotal.lngDetailsPrice(CInt((shtRow / 2) - 1)) = usrPlanItem.intItemPrice(shtCount)
                 shtRow = shtRow + 2
-                usrSlipTotal.shtDetailsTaxClass(CInt(((shtRow - 2) / 2) - 1)) = usrPlanItem.shtTaxClass(shtCount)
-                usrSlipTotal.shtDetailsProcessClass(CInt(((shtRow - 2) / 2) - 1)) = usrPlanItem.shtItemClass(shtCount)
-                usrSlipTotal.lngDetailsPrice(CInt(((shtRow - 2) / 2) - 1)) = usrPlanItem.intItemPrice(shtCount)
 
             Next
         End With
