@@ -1,6 +1,6 @@
 ' InputEx.InputEx: stands in for the third-party "NewInput" text box control, whose
 ' original is not available. Written from its callers in 003_GofukuSystem/src (designer
-' settings, basUtility.vb, frmCompany.vb, frmLedger.vb, frmUserSearch.2.vb, frmInputBox.vb).
+' settings, basUtility.vb, frmCompany.vb, frmLedger.vb, frmUserSearch.ConditionFile.vb, frmInputBox.vb).
 Namespace InputEx
 
     ''' <summary>

@@ -1,6 +1,6 @@
 ' NonHCopyNet.HardCopyClass: stands in for the third-party screen hard-copy library, whose
 ' original is not available. Written from its caller in 003_GofukuSystem/src
-' (frmUserGage.2.vb, the "画面印刷" choice of the print dialog).
+' (frmUserGage.Events.vb, the "画面印刷" choice of the print dialog).
 Namespace NonHCopyNet
 
     ''' <summary>Prints an image of the active form.</summary>
