@@ -27,6 +27,9 @@ Module basGofukuSystem
     ''' </summary>
     Public Const cntFamilyMax As Integer = 15                  '一人が管理できる家族数
     Public Const cgintMaxRentalRow As Integer = 25             'セット商品の明細最大行数(売上伝票の明細行数)
+    ' The tables that a backup writes and a restore expects a file for: every name starting with
+    ' "t_" (the underscore escaped), in name order.
+    Public Const cntBackupTableListSQL As String = "select TableName from pg_tables where tablename like 't!_%' escape '!' order by tablename;"
 
     'USER_MENBER 送信データのHistoryテーブル----------------------------------------------------------------------------------------
     Public Structure usrItemUserGetTag
@@ -804,9 +807,7 @@ Module basGofukuSystem
             Return ("フォルダーが存在しません")
         End If
 
-        ' Every table whose name starts with "t_", in name order: the same list that a restore
-        ' expects a file for.
-        strSql = "select TableName from pg_tables where tablename like 't!_%' escape '!' order by tablename;"
+        strSql = cntBackupTableListSQL
         Using dtsTable As New DataSet
             Using pgaTable As New NpgsqlDataAdapter
                 basUtility.pglCursorOpen(cn, strSql, "TableList", pgaTable, dtsTable)

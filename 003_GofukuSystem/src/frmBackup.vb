@@ -45,7 +45,7 @@ Public Class frmBackup
         hstTable = New Hashtable()
         If Directory.Exists(lblFilePath.Text) = False Then Return "フォルダーが存在しません"
 
-        strSQL = "select TableName from pg_tables where tablename like 't!_%' escape '!' order by tablename;"
+        strSQL = cntBackupTableListSQL
 
         Using ds As New DataSet
             Using da As New NpgsqlDataAdapter
