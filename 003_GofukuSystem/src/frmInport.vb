@@ -501,9 +501,9 @@ Public Class frmInport
             Select Case ksgList.Cell(shtIndex + 1, 2).Value
 
                 Case ("郵便番号")
-                    ' Expects at least seven characters and inserts the hyphen after the third.
-                    ' For example, 1234567 becomes 123-4567.
-                    usrZip.strZipCode = strField.Substring(0, 3) & "-" & strField.Substring(3, 4)
+                    ' Seven digits get the hyphen after the third, e.g. 1234567 becomes 123-4567; a
+                    ' code of any other form is stored empty, as for the prospect import.
+                    usrZip.strZipCode = subZipCodeConvert(strField)
                 Case ("よみ（県）")
                     ' Pads and cuts to 50 characters, then trims. Longer values are truncated to
                     ' 50 characters, and shorter ones keep their text.
@@ -741,70 +741,78 @@ Public Class frmInport
         Dim blnRet As Boolean = False
 
 
-        Select Case strProcess
-            '転送前の処理
+        ' The whole import is one transaction, so a failed or unreadable row leaves the tables as
+        ' they were.
+        pglBeginTransaction(Cnn)
+        Try
+            Select Case strProcess
+                '転送前の処理
 
-            Case ("郵便番号インポート")
-                ' Existing postal rows are deleted before any line is read, so each run replaces
-                ' the table contents rather than appending to them.
-                blnRet = pglExcute(Cnn, "DELETE FROM T_ZipNew;")
+                Case ("郵便番号インポート")
+                    ' Existing postal rows are deleted before any line is read, so each run replaces
+                    ' the table contents rather than appending to them.
+                    blnRet = pglExcute(Cnn, "DELETE FROM T_ZipNew;")
 
-            Case ("新規名簿インポート")
-                ' Keys continue from the next free NewUserCode. The control code suffix restarts
-                ' at 1 on every import.
-                usrConvertStatus.intPrimaryKey = fncPrimaryKeyNextCodeGet(Cnn, "T_NewUser", "NewUserCode")
-                usrConvertStatus.intControlCode = 1
+                Case ("新規名簿インポート")
+                    ' Keys continue from the next free NewUserCode. The control code suffix restarts
+                    ' at 1 on every import.
+                    usrConvertStatus.intPrimaryKey = fncPrimaryKeyNextCodeGet(Cnn, "T_NewUser", "NewUserCode")
+                    usrConvertStatus.intControlCode = 1
 
-        End Select
+            End Select
 
-        If blnRet = False Then
+            If blnRet = False Then
 
-            'テキストファイルから１行ずつデータを読み込み
+                'テキストファイルから１行ずつデータを読み込み
 
-            Dim Encode As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift-JIS")
-            Using objStreamReader As New StreamReader(lblInportFile.Text, Encode)
-                Dim strReadText As String = objStreamReader.ReadLine
-                Dim strText() As String
+                Dim Encode As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift-JIS")
+                Using objStreamReader As New StreamReader(lblInportFile.Text, Encode)
+                    Dim strReadText As String = objStreamReader.ReadLine
+                    Dim strText() As String
 
 
-                ' The loop stops at the first empty line as well as at end of file. Nothing
-                ' returned by ReadLine compares equal to "" in Visual Basic, so any rows after a
-                ' blank line are not imported.
-                While strReadText <> ""
-                    intReadRow = intReadRow + 1
-                    lblStatus.Text = intReadRow.ToString & "行目を処理中"
-                    ' Repaints the status label. Controls were disabled beforehand so clicks
-                    ' cannot start a second run.
-                    My.Application.DoEvents()
+                    ' The loop stops at the first empty line, at end of file and after the first
+                    ' failed row. Nothing returned by ReadLine compares equal to "" in Visual Basic,
+                    ' so any rows after a blank line are not imported.
+                    While strReadText <> "" AndAlso blnRet = False
+                        intReadRow = intReadRow + 1
+                        lblStatus.Text = intReadRow.ToString & "行目を処理中"
+                        ' Repaints the status label. Controls were disabled beforehand so clicks
+                        ' cannot start a second run.
+                        My.Application.DoEvents()
 
-                    ' intReadRow also counts the skipped header line. With a header, the first
-                    ' data row is processed as row 2, and row 2 becomes its ZipKey.
-                    If intReadRow = 1 AndAlso chkFirstRow.Checked = True Then
-                        '先頭にデータ内容がなかった場合は、１行目を取り込まない
+                        ' intReadRow also counts the skipped header line. With a header, the first
+                        ' data row is processed as row 2, and row 2 becomes its ZipKey.
+                        If intReadRow = 1 AndAlso chkFirstRow.Checked = True Then
+                            '先頭にデータ内容がなかった場合は、１行目を取り込まない
+                            strReadText = objStreamReader.ReadLine
+                            Continue While
+
+                        End If
+
+
+                        strText = Split(strReadText, strSeparatorChar(cboSeparator.SelectedIndex))
+
+                        Select Case strProcess
+
+                            Case ("郵便番号インポート")
+                                ' ZipKey is the file line number, so keys are unique only within one
+                                ' run. The DELETE before the loop clears any keys from earlier runs.
+                                blnRet = subNewZipConvert(intReadRow, strText)
+
+                            Case ("新規名簿インポート")
+                                blnRet = subReadNewUserConvert(strText)
+                                intCounter += 1
+                        End Select
                         strReadText = objStreamReader.ReadLine
-                        Continue While
 
-                    End If
-
-
-                    strText = Split(strReadText, strSeparatorChar(cboSeparator.SelectedIndex))
-
-                    Select Case strProcess
-
-                        Case ("郵便番号インポート")
-                            ' ZipKey is the file line number, so keys are unique only within one
-                            ' run. The DELETE before the loop clears any keys from earlier runs.
-                            blnRet = subNewZipConvert(intReadRow, strText)
-
-                        Case ("新規名簿インポート")
-                            blnRet = subReadNewUserConvert(strText)
-                            intCounter += 1
-                    End Select
-                    strReadText = objStreamReader.ReadLine
-
-                End While
-            End Using
-        End If
+                    End While
+                End Using
+            End If
+        Catch ex As Exception
+            ' A field that cannot be converted ends the import like a failed row.
+            blnRet = True
+        End Try
 
         ' True from any step means failure. In that case the statements are rolled back rather
         ' than committed.

@@ -77,6 +77,35 @@ Public Class NewUserTests
     End Sub
 
     <Fact>
+    Public Sub ImportStopsAtABadRowAndKeepsNone()
+        Prepare()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "newuser_import_bad.csv")
+        ' a row with more columns than the list maps, then a relation code past Int16
+        For Each bad As String In {"075-2,大阪一郎,11" & New String(","c, 50), "075-2,大阪一郎,99999"}
+            IO.File.WriteAllText(file, "075-1,京都一郎,11" & vbCrLf & bad & vbCrLf & "075-3,奈良一郎,11" & vbCrLf, Text.Encoding.GetEncoding("Shift-JIS"))
+            OnDialog(Sub(f) f.BeginInvoke(Sub()
+                                              Dim imp = CType(f, GofukuSystem.frmInport)
+                                              imp.lblInportFile.Text = file
+                                              imp.cboSeparator.SelectedIndex = 2
+                                              imp.ksgList.Cell(1, 2).Value = "電話番号"
+                                              imp.ksgList.Cell(2, 2).Value = "親氏名(氏+名)"
+                                              imp.ksgList.Cell(3, 2).Value = "親続柄コード"
+                                              imp.cmdInport.PerformClick()
+                                              imp.Close()
+                                          End Sub))
+            Ui(Sub()
+                   Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
+                   menu.Show()
+                   menu.cmdNewUserConvert.PerformClick()
+                   menu.Close()
+               End Sub)
+        Next
+        Assert.Equal({"インポート処理を中断しました", "インポート処理を中断しました"}, Messages)
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM T_NewUser"))
+        Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM T_Process WHERE ProcessName = 'SystemLock'"))
+    End Sub
+
+    <Fact>
     Public Sub ImportWithoutAFileIsRefused()
         Prepare()
         OnDialog(Sub(f) f.BeginInvoke(Sub()
