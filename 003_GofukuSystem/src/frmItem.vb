@@ -264,9 +264,11 @@ Public Class frmItem
                 Call pglCommitTransaction(Cnn)
 
                 blnDataChanged = False
-                ' The entered code becomes the current key, so later duplicate checks and lock
-                ' calls use it.
+                ' The entered code becomes the current key (訂正), so later duplicate checks, lock
+                ' calls and saves use it.
+                shtEntryMode = 1
                 objPrimaryKey = txtItemCode.inpExValue
+                lblEntryMode.Text = "訂正"
 
             End If
 
@@ -417,10 +419,10 @@ Public Class frmItem
                 blnResult = pglExcute(Cnn, strSQL)
 
                 If blnResult = False Then
-                    ' The deleted row moves one below the lowest code and becomes a row a new
-                    ' entry can take over. For example, with MIN = -2 it gets -3; with MIN = 1 it
-                    ' gets 0.
-                    intNewPrimary = fncNumericConvert(pglExcuteScalar(Cnn, "SELECT MIN(ItemCode) FROM T_Item;")) - 1
+                    ' The deleted row moves one below the lowest code, and never above -1, and
+                    ' becomes a row a new entry can take over. For example, with MIN = -2 it gets
+                    ' -3; with MIN = 1 it gets -1.
+                    intNewPrimary = Math.Min(fncNumericConvert(pglExcuteScalar(Cnn, "SELECT MIN(ItemCode) FROM T_Item;")), 0) - 1
                     strSQL = "UPDATE T_Item SET ItemCode=" & intNewPrimary.ToString & " WHERE ItemCode=" & objPrimaryKey.ToString & ";"
                     blnResult = pglExcute(Cnn, strSQL)
                 End If

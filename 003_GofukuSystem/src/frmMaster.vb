@@ -385,7 +385,7 @@ Public Class frmMaster
                     '必須アイテム入力チェック
                 ElseIf .Focusing.Col = 1 Then
                     '数字に変換可能か？
-                    If IsNumeric(inpText) = False Then
+                    If IsNumeric(inpText) = False OrElse CDbl(inpText) < 0 Then
                         strErrorMessage = "数字のみの入力です"
                     ElseIf inpText.Length > 2 Then
                         ' Two digits keep base plus code inside its own 100 block, since 300 + 99

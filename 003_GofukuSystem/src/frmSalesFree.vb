@@ -107,7 +107,7 @@ Public Class frmSalesFree
 
     ''' <summary>
     ''' Callers also pass strings, which are converted to Short here, so the value must be numeric.
-    ''' Only the first character of SalesFreeCode is compared with it.
+    ''' A row belongs to it when SalesFreeCode is the class followed by SalesFreeCount.
     ''' </summary>
     Private Sub subSQL(ByVal shtCode As Short)
         '*****************************************************************************
@@ -134,7 +134,7 @@ Public Class frmSalesFree
 
         'SQL文の設定
         strSQL = "SELECT * FROM T_SalesFree " & _
-                    "WHERE SUBSTR(SalesFreeCode,1,1) = " & basUtility.fncDatabaseString(objPrimaryKey.ToString, False) & _
+                    "WHERE SalesFreeCode = " & basUtility.fncDatabaseString(objPrimaryKey.ToString, False) & " || SalesFreeCount" & _
                         " ORDER BY SalesFreeCount;"
 
         'データセットクリア
@@ -277,9 +277,9 @@ Public Class frmSalesFree
     End Function
 
     ''' <summary>
-    ''' Deletes every row whose code starts with the key, then reinserts one row per grid line.
-    ''' Returns True on failure. It runs inside the transaction opened by subDataSave, so a failed
-    ''' insert lets the deletion be rolled back as well.
+    ''' Deletes every row of the class (code = key followed by count), then reinserts one row per
+    ''' grid line. Returns True on failure. It runs inside the transaction opened by subDataSave,
+    ''' so a failed insert lets the deletion be rolled back as well.
     ''' </summary>
     Private Function subUpdateMaster() As Boolean
         Dim i As Short
@@ -287,8 +287,8 @@ Public Class frmSalesFree
         Dim strSQL As String
         Dim blnError As Boolean
 
-        ' LIKE with a trailing % matches every code that starts with the key.
-        strSQL = "DELETE FROM T_SalesFree WHERE SalesFreeCode Like '" & objPrimaryKey & "%';"
+        ' Only the class's own codes match, so class 1 leaves class 10's "103" alone.
+        strSQL = "DELETE FROM T_SalesFree WHERE SalesFreeCode = '" & objPrimaryKey & "' || SalesFreeCount;"
 
         '商品マスターの削除テーブルから行の削除
         blnError = basUtility.pglExcute(Cnn, strSQL)
@@ -665,9 +665,9 @@ Public Class frmSalesFree
                 'トランザクション開始
                 basUtility.pglBeginTransaction(Cnn)
 
-                ' Uses the same prefix match as the save, so every count row of the table is
+                ' Uses the same class match as the save, so every count row of the table is
                 ' removed together.
-                strSQL = "DELETE FROM T_SalesFree WHERE SalesFreeCode Like '" & objPrimaryKey.ToString & "%';"
+                strSQL = "DELETE FROM T_SalesFree WHERE SalesFreeCode = '" & objPrimaryKey.ToString & "' || SalesFreeCount;"
 
                 '商品マスターの削除テーブルから行の削除
                 If Not basUtility.pglExcute(Cnn, strSQL) Then

@@ -209,9 +209,37 @@ Public Class MasterTests
     End Sub
 
     <Fact>
+    Public Sub Item_SavedAgainOnTheSameScreen_DeletedWithNoFreeSlotLeft()
+        WithMenu(Sub(menu)
+                     menu.cmdItemEntry.PerformClick()
+                     Dim i = GofukuSystem.My.MyProject.Forms.frmItem
+                     Dim search = Sub(code As String)
+                                      OnDialog(Sub(f)
+                                                   CType(f, GofukuSystem.frmInputBox).txtInput.inpExValue = code
+                                                   CType(f, GofukuSystem.frmInputBox).cmdOK.PerformClick()
+                                               End Sub)
+                                      i.cmdSearch.PerformClick()
+                                  End Sub
+                     ' saved by a search for a code that isn't there, so the new item stays on screen
+                     i.txtItemCode.inpExValue = "7" : i.txtItemName.inpExValue = "長襦袢"
+                     AnswerSave(DialogResult.OK)
+                     search("99")
+                     i.txtItemName.inpExValue = "長襦袢2"
+                     AnswerSave(DialogResult.OK)
+                     i.cmdNew.PerformClick()
+                     Assert.Equal("長襦袢2", Scalar("SELECT string_agg(ItemName, ',') FROM T_Item WHERE ItemCode = 7"))
+                     Sql("DELETE FROM T_Item WHERE ItemCode < 0")
+                     search("7")
+                     i.cmdDelete.PerformClick()
+                     i.Close()
+                 End Sub)
+        Assert.Equal(0L, Scalar("SELECT count(*) FROM T_Item WHERE ItemCode >= 0"))
+    End Sub
+
+    <Fact>
     Public Sub ZipSearch_ListsWithLayout_ImportsPostcodes_StockListOpens()
         Dim csv As String = Path.Combine(Path.GetTempPath(), "zip_master_test.csv")
-        File.WriteAllText(csv, "6040003,京都府" & vbCrLf & "6040004,京都府" & vbCrLf & "6040005,京都府" & vbCrLf, Text.Encoding.GetEncoding("Shift-JIS"))
+        File.WriteAllText(csv, "6040003,京都府" & vbCrLf & "6040004,京都府" & vbCrLf & "6040005,京都府" & vbCrLf & ",京都府" & vbCrLf, Text.Encoding.GetEncoding("Shift-JIS"))
         Dim importTitle As String = "", listed As Integer
         WithMenu(Sub(menu)
                      Sql("INSERT INTO T_ZipNew(ZipKey, ZipCode, Address1) VALUES (1, '604-0001', '京都府'), (2, '604-0002', '京都府')")
@@ -235,7 +263,7 @@ Public Class MasterTests
                                 imp.cmdInport.PerformClick()
                             End Sub)
                      z.ToolStrip1.Items.Cast(Of ToolStripItem).Single(Function(b) b.Text = "取込").PerformClick()
-                     Assert.Equal(3, z.grdList.Rows.Count)
+                     Assert.Equal(4, z.grdList.Rows.Count)   ' the row without a postcode too
                      z.Close()
                      menu.cmdStockedList.PerformClick()
                      Assert.Equal("在庫明細一覧", GofukuSystem.My.MyProject.Forms.frmStockedList.Text)
@@ -304,6 +332,43 @@ Public Class MasterTests
         Assert.Equal("コードに重複があります" & vbCrLf & "このままでは保存できません。", refusal)
         Assert.Equal("402,403,404,405,406", Scalar("SELECT string_agg(MasterCode::text, ',' ORDER BY MasterCode) FROM T_Master WHERE MasterCode / 100 = 4"))
         Assert.Equal({"行を削除します。よろしいですか"}, Messages)
+    End Sub
+
+    <Fact>
+    Public Sub CodeMaster_NegativeCodeRefused()
+        WithMenu(Sub(menu)
+                     OnForm(Sub(f)
+                                Dim m = CType(f, GofukuSystem.frmMaster)
+                                ' typed, then left for the name cell, where the code is checked
+                                m.ksgList.SetFocus(7, 1, True)
+                                GetType(EvrenexSolutions.KsGrid.KsGrid).GetMethod("BeginEdit", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m.ksgList, {"-5", True})
+                                m.ksgList.SetFocus(7, 2, True)
+                                GridType(m.ksgList, 7, 2, "下駄")
+                                m.Close()
+                            End Sub)
+                     AnswerSave(DialogResult.OK)
+                     menu.cmdDepartment.PerformClick()
+                 End Sub)
+        Assert.Equal({"数字のみの入力です"}, Messages)
+        Assert.Equal(0L, Scalar("SELECT count(*) FROM T_Master WHERE MasterName = '下駄'"))
+    End Sub
+
+    <Fact>
+    Public Sub LoanRates_Class1AndClass10KeptApart()
+        Dim shown As String = ""
+        WithMenu(Sub(menu)
+                     Sql("INSERT INTO T_SalesFree(SalesFreeCode, SalesFreeName, SalesFreeCount) VALUES ('13', 'Loan1', 3), ('103', 'Loan10', 3)")
+                     OnForm(Sub(f)
+                                Dim r = CType(f, GofukuSystem.frmSalesFree)
+                                shown = r.txtName.inpExValue & ":" & r.ksgList.Cell(2, 1).Value
+                                GridType(r.ksgList, 1, 1, "6")
+                                r.Close()
+                            End Sub)
+                     AnswerSave(DialogResult.OK)
+                     menu.cmdSalesFreeEntry.PerformClick()
+                 End Sub)
+        Assert.Equal("Loan1:", shown)
+        Assert.Equal("103,16", Scalar("SELECT string_agg(SalesFreeCode, ',' ORDER BY SalesFreeCode) FROM T_SalesFree"))
     End Sub
 
     <Fact>
