@@ -954,6 +954,8 @@ Public Class frmYearUpdate
 ' touched.
 ROLLBACK_END:
         pglRollbackTransaction(Cnn)
+        ' subCompanyUpdate has already moved the period in memory; the stored one is read back.
+        Call fncCompanyRead(Cnn)
         Me.Cursor = Cursors.Default
         MessageBox.Show("処理に失敗しました", strMessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         GoTo PROCESS_END
@@ -1044,9 +1046,11 @@ PROCESS_END:
     Private Sub txtYearLedgerDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtYearLedgerDate.Validating
         If IsDate(txtYearLedgerDate.inpExValue) Then
             ' Keeps the year and month entered and replaces the day with the company demand day,
-            ' e.g. month 02 with demand day 20 becomes yyyy/02/20. A value that is not a date
-            ' cancels validation and keeps focus here.
-            txtYearLedgerDate.inpExValue = CDate(txtYearLedgerDate.inpExValue).ToString("yyyy/MM") & "/" & usrCompany.shtDemandDay.ToString
+            ' e.g. month 02 with demand day 20 becomes yyyy/02/20; a day past the month's end
+            ' becomes its last day. A value that is not a date cancels validation and keeps focus
+            ' here.
+            Dim dteDate As Date = CDate(txtYearLedgerDate.inpExValue)
+            txtYearLedgerDate.inpExValue = dteDate.ToString("yyyy/MM") & "/" & Math.Min(CInt(usrCompany.shtDemandDay), Date.DaysInMonth(dteDate.Year, dteDate.Month)).ToString
             e.Cancel = False
         Else
             e.Cancel = True

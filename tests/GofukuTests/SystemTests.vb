@@ -101,7 +101,8 @@ Public Class SystemTests
             "INSERT INTO T_PayDetails(SlipCode, SerialNo, PayType, ItemPrice) VALUES (1, 1, 10, 20000);" &
             "INSERT INTO T_Item(ItemCode, ItemIndex, ItemName, ItemUnit) VALUES (5, 1, '訪問着', '枚');" &
             "INSERT INTO T_Tanaoroshi(GoodsCode, SlipClass, SlipDate, SupplierCode, GoodsName, ItemCost, StockCount, ReferencePrice) VALUES ('5-A1', 3, '2025-09-01', 1, '訪問着', 30000, 1, 80000);")
-        Dim refused As Boolean
+        Sql("UPDATE T_Company SET DemandDay = 31")   ' 末日: April's closing is the 30th
+        Dim refused As Boolean, ledgerDate As String = ""
         OnDialog(Sub(f)
                      Dim year = CType(f, GofukuSystem.frmYearUpdate)
                      ' a month out of range keeps the date box from being left
@@ -109,6 +110,7 @@ Public Class SystemTests
                      refused = Not year.ValidateChildren()
                      year.txtYearLedgerDate.inpExValue = "2025/04/01"
                      year.ValidateChildren()
+                     ledgerDate = year.txtYearLedgerDate.inpExValue
                      year.cmdOK.PerformClick()
                      year.Close()
                  End Sub)
@@ -117,6 +119,7 @@ Public Class SystemTests
                      menu.cmdYearUpdate.PerformClick()
                  End Sub)
         Assert.True(refused)
+        Assert.Equal("2025/04/30", ledgerDate)
         Assert.Equal({"処理を完了しました"}, Messages)
         Assert.Equal("2", Scalar("SELECT string_agg(SlipCode, ',') FROM T_SalesSlip"))
         Assert.Equal("1:1,-1:-1", Scalar("SELECT string_agg(StorageKey || ':' || SlipCode, ',' ORDER BY StorageKey DESC) FROM T_YearSalesSlip"))
