@@ -9,6 +9,16 @@ Public Class NewUserTests
         ResetDialogs()
     End Sub
 
+    ' 外部名簿変換 from the menu; the queued dialog answers drive the import screen.
+    Private Sub ConvertFromMenu()
+        Ui(Sub()
+               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
+               menu.Show()
+               menu.cmdNewUserConvert.PerformClick()
+               menu.Close()
+           End Sub)
+    End Sub
+
     <Fact>
     Public Sub EntryIsSavedOnCloseAndReopens()
         Prepare()
@@ -63,12 +73,7 @@ Public Class NewUserTests
                                           Next
                                           rel.cmdSave.PerformClick()
                                       End Sub))
-        Ui(Sub()
-               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
-               menu.Show()
-               menu.cmdNewUserConvert.PerformClick()
-               menu.Close()
-           End Sub)
+        ConvertFromMenu()
         Assert.Equal({"インポート処理を完了しました。終了します", "続柄を変換しました"}, Messages)
         Assert.Equal("11,12,13,", values)
         Dim imported = Rows("SELECT n.TelNo, n.UserControlCode, m.UserName, m.RelationCode FROM T_NewUser n JOIN T_NewUserMenber m USING (NewUserCode) ORDER BY NewUserCode, UserMenberIndex")
@@ -93,12 +98,7 @@ Public Class NewUserTests
                                               imp.cmdInport.PerformClick()
                                               imp.Close()
                                           End Sub))
-            Ui(Sub()
-                   Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
-                   menu.Show()
-                   menu.cmdNewUserConvert.PerformClick()
-                   menu.Close()
-               End Sub)
+            ConvertFromMenu()
         Next
         Assert.Equal({"インポート処理を中断しました", "インポート処理を中断しました"}, Messages)
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM T_NewUser"))
@@ -114,12 +114,7 @@ Public Class NewUserTests
                                           imp.cmdInport.PerformClick()
                                           imp.Close()
                                       End Sub))
-        Ui(Sub()
-               Dim menu = GofukuSystem.My.MyProject.Forms.frmSelect
-               menu.Show()
-               menu.cmdNewUserConvert.PerformClick()
-               menu.Close()
-           End Sub)
+        ConvertFromMenu()
         Assert.Equal({"ファイル名が指定されていません"}, Messages)
         Assert.Equal(0L, Scalar("SELECT COUNT(*) FROM T_NewUser"))
     End Sub
